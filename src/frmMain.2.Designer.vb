@@ -1,0 +1,54 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmdExport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdExportText As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdExportRTF As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdAsciiTable As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmdPastStrings As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdInsertDate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdInsertTime As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdInsertDateTime As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmdInsertFilename As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdHexTable As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmdDSDT_Problems As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmdRelease As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdCreateAssemblerSource As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdCreateCSource As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdCreateAssemblerHex As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmdCreateCHex As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmdClearReleasedic As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents barZoomIn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents barZoomOut As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents lblLine As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents cmdDosCommand As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdTests As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdFullCPU As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdStandby As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdHibernate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdOptions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdTransperent As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdAlwaysOnTop As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdFunctionESC As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdMin2Taskbar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdMin2SysFach As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdMin2Exit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents notSysbar As System.Windows.Forms.NotifyIcon
+    Friend WithEvents cmdLastDosCommand As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator19 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents barDebug As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmdMinimizeToSys As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator20 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmdShowToolbar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdShowStatusbar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdGotoLine As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents conMain As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents conCut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents conCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents conPast As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents conCopyAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator21 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents conConvertNumber As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmdClipboard As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdViewClipboard As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdDeleteClipboard As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents barTabRight As System.Windows.Forms.ToolStripButton
+    Friend WithEvents barTabLeft As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmdMarkBlock As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblCol As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents barCommentIn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents barCommentOut As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cenToDoComment As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdAusschnitt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdTabRight As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdTabLeft As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator23 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmdCommentIn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdCommentOut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmdPlugIns As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents barDeleteDebugFolder As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmdSearch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator24 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmdWholeScreen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator25 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmdExpand As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdMakeBigLetters As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdMakeSmallLetters As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator26 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tabSidebar As System.Windows.Forms.TabControl
+    Friend WithEvents tabTextExplorer As System.Windows.Forms.TabPage
+    Friend WithEvents tabFileManager As System.Windows.Forms.TabPage
+    Friend WithEvents treTextExplorer As System.Windows.Forms.TreeView
+    Friend WithEvents barExplorer As System.Windows.Forms.ToolStrip
+    Friend WithEvents barExplorerRefresh As System.Windows.Forms.ToolStripButton
+    Friend WithEvents barExplorerExpandAll As System.Windows.Forms.ToolStripButton
+    Friend WithEvents barExplorerSort As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator27 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator29 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmdNavigation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdNextMethod As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdPreviewMethode As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator28 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmdNextDevice As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdPreviewDevice As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator30 As System.Windows.Forms.ToolStripSeparator
+End Class

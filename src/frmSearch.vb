@@ -1,0 +1,107 @@
+Public Class frmSearch
+    ''' <summary>
+    ''' This is a field initializer, so the first search starts at the main caret position from when
+    ''' this form was constructed, not from when it is shown.
+    ''' </summary>
+    Private intPos As Int32 = frmMain.txtMain.SelectionStart
+    Private booIsMark As Boolean = False
+
+    Private Sub cmdSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSearch.Click
+        Dim intSearchOptions = RichTextBoxFinds.None
+
+        If chkLetter.Checked = True Then
+            ' Each flag is added at most once, so + acts as Or, e.g. MatchCase + Reverse = 4 + 16
+            ' = 20.
+            intSearchOptions = intSearchOptions + RichTextBoxFinds.MatchCase
+        End If
+
+        If chkWholeWords.Checked = True Then
+            intSearchOptions = intSearchOptions + RichTextBoxFinds.WholeWord
+        End If
+
+        If chkSearchUp.Checked = True Then
+            intSearchOptions = intSearchOptions + RichTextBoxFinds.Reverse
+        End If
+
+
+
+        ' Find returns -1 when nothing matches. Otherwise it selects the hit and returns its start
+        ' index.
+        If frmMain.txtMain.Find(txtSearchString.Text, intPos, intSearchOptions) < 0 Then
+            MsgBox("Keine Suchergebnisse gefunden!", MsgBoxStyle.Information, "ZENDADOR Notepad")
+        Else
+            intPos = frmMain.txtMain.Find(txtSearchString.Text, intPos, intSearchOptions)
+            frmMain.txtMain.Focus()
+            ' The next search starts one past this hit's start, so the same hit is not found
+            ' again.
+            intPos = intPos + 1
+            booIsMark = True
+        End If
+
+    End Sub
+
+    Private Sub barReplace_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles barReplace.Click
+        txtReplaceString.Enabled = True
+        cmdReplace.Enabled = True
+    End Sub
+
+    Private Sub barSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles barSearch.Click
+        txtReplaceString.Enabled = False
+        cmdReplace.Enabled = False
+    End Sub
+
+    Private Sub cmdReplace_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdReplace.Click
+        If booIsMark = True Then
+            ' A found hit leaves intPos one past its start. Stepping back, e.g. from 11 to 10,
+            ' makes the replace match that hit rather than the next one.
+            intPos = intPos - 1
+            booIsMark = False
+        End If
+
+        Dim intSearchOptions = RichTextBoxFinds.None
+
+        If chkLetter.Checked = True Then
+            intSearchOptions = intSearchOptions + RichTextBoxFinds.MatchCase
+        End If
+
+        If chkWholeWords.Checked = True Then
+            intSearchOptions = intSearchOptions + RichTextBoxFinds.WholeWord
+        End If
+
+        If chkSearchUp.Checked = True Then
+            intSearchOptions = intSearchOptions + RichTextBoxFinds.Reverse
+        End If
+
+
+
+        If frmMain.txtMain.Find(txtSearchString.Text, intPos, intSearchOptions) < 0 Then
+            MsgBox("Keine Suchergebnisse gefunden!", MsgBoxStyle.Information, "ZENDADOR Notepad")
+        Else
+            intPos = frmMain.txtMain.Find(txtSearchString.Text, intPos, intSearchOptions)
+            frmMain.txtMain.Focus()
+            frmMain.txtMain.SelectedText = txtReplaceString.Text
+            intPos = intPos + 1
+        End If
+    End Sub
+
+    Private Sub txtSearchString_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSearchString.TextChanged
+        ' New search text makes the last hit stale, so replace must not step back.
+        booIsMark = False
+    End Sub
+
+    ''' <summary>
+    ''' Load runs only before this instance is first displayed, so showing it again keeps its
+    ''' current mode until a toolbar button switches it.
+    ''' </summary>
+    Private Sub frmSearch_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If frmMain.booSearchOnly = True Then
+            txtReplaceString.Enabled = False
+            cmdReplace.Enabled = False
+        Else
+            txtReplaceString.Enabled = True
+            cmdReplace.Enabled = True
+        End If
+    End Sub
+
+
+End Class
