@@ -46,9 +46,8 @@ Partial Public Class frmMain
                 ElseIf strColor = "Red" Then
                     KeyWordlist(EntryCounter).Color = Color.Red
                 ElseIf strColor = "Orange" Then
-                    ' The file value Orange is shown as purple. Any unknown colour name falls back
-                    ' to Cornsilk.
-                    KeyWordlist(EntryCounter).Color = Color.Purple
+                    ' Any unknown colour name falls back to Cornsilk.
+                    KeyWordlist(EntryCounter).Color = Color.Orange
                 Else
                     KeyWordlist(EntryCounter).Color = Color.Cornsilk
                 End If

@@ -90,7 +90,7 @@ Partial Public Class frmMain
             If tblRow("Title").ToString = sender.ToString Then
                 ' Each line break inside the licence is followed by "*  ", so every later licence
                 ' line gets the prefix.
-                txtMain.SelectedText = Microsoft.VisualBasic.vbNewLine & "*/" & (tblRow("Licence").ToString.Replace(Microsoft.VisualBasic.vbNewLine, "" & Microsoft.VisualBasic.vbNewLine & "*  ")) & Microsoft.VisualBasic.vbNewLine & "/*" & Microsoft.VisualBasic.vbNewLine
+                txtMain.SelectedText = Microsoft.VisualBasic.vbNewLine & "/*" & (tblRow("Licence").ToString.Replace(Microsoft.VisualBasic.vbNewLine, "" & Microsoft.VisualBasic.vbNewLine & "*  ")) & Microsoft.VisualBasic.vbNewLine & "*/" & Microsoft.VisualBasic.vbNewLine
             End If
         Next
     End Sub
