@@ -14,9 +14,9 @@ Public Class frmCommandBrowser
             ' Drops the folder and the last four characters, which assumes a ".rtf" extension. For
             ' example, "…\Help\CommandBrowser\Goto.rtf" becomes "Goto", and "Goto" & ".rtf"
             ' rebuilds the path when loading.
-            arrFilelist.Add(strFile.Substring(strFile.LastIndexOf("\") + 1, strFile.Length - (5 + strFile.LastIndexOf("\"))))
+            arrFilelist.Add(strFile.Substring(strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFile.Length - (5 + strFile.LastIndexOf(Path.DirectorySeparatorChar))))
 
-            lstCommands.Items.Add(strFile.Substring(strFile.LastIndexOf("\") + 1, strFile.Length - (5 + strFile.LastIndexOf("\"))))
+            lstCommands.Items.Add(strFile.Substring(strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFile.Length - (5 + strFile.LastIndexOf(Path.DirectorySeparatorChar))))
         Next
 
         ' Shows the first entry in sorted order, so the folder must hold at least one file.

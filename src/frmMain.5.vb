@@ -158,7 +158,7 @@ Partial Public Class frmMain
             If sTool.EndsWith(".exe") Then
                 ' This strips the folder and the last four characters. For example,
                 ' "...\PlugIns\Tool.exe" becomes "Tool".
-                sTool = sTool.Substring(sTool.LastIndexOf("\") + 1, sTool.Length - sTool.LastIndexOf("\") - 5)
+                sTool = sTool.Substring(sTool.LastIndexOf(Path.DirectorySeparatorChar) + 1, sTool.Length - sTool.LastIndexOf(Path.DirectorySeparatorChar) - 5)
                 cmdPlugIns.DropDownItems.Add(sTool.ToString, Nothing, AddressOf PlugIn_Click)
             End If
         Next
@@ -453,31 +453,31 @@ Partial Public Class frmMain
             With treFile
                 .BeginUpdate()
                 .Nodes(0).Nodes.Clear()
-                .Nodes(0).Text = strCurrentPath.Substring(0, strCurrentPath.LastIndexOf("\") + 1)
+                .Nodes(0).Text = strCurrentPath.Substring(0, strCurrentPath.LastIndexOf(Path.DirectorySeparatorChar) + 1)
             End With
 
 
             ' Only the folder of the file and one level of subfolders are listed. Counter is the
             ' index of the folder node just added, and it only moves on for folders that were
             ' added.
-            For Each strFolder In Directory.GetDirectories(strCurrentPath.Substring(0, strCurrentPath.LastIndexOf("\") + 1))
+            For Each strFolder In Directory.GetDirectories(strCurrentPath.Substring(0, strCurrentPath.LastIndexOf(Path.DirectorySeparatorChar) + 1))
                 ' The contents of this system folder normally cannot be listed, so it is skipped.
                 If Not strFolder.EndsWith("System Volume Information") Then
                     With treFile
                         ' Node keys are "Folder_" or "File_" plus the name. Image 3 marks folders
                         ' and image 4 marks files.
-                        .Nodes(0).Nodes.Add("Folder_" & strFolder.Substring(strFolder.LastIndexOf("\") + 1, strFolder.Length - (strFolder.LastIndexOf("\") + 1)), strFolder.Substring(strFolder.LastIndexOf("\") + 1, strFolder.Length - (strFolder.LastIndexOf("\") + 1)), 3, 3)
+                        .Nodes(0).Nodes.Add("Folder_" & strFolder.Substring(strFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFolder.Length - (strFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strFolder.Substring(strFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFolder.Length - (strFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
                     End With
 
                     For Each strUnterFolder In Directory.GetDirectories(strFolder)
                         With treFile
-                            .Nodes(0).Nodes(Counter).Nodes.Add("Folder_" & strUnterFolder.Substring(strUnterFolder.LastIndexOf("\") + 1, strUnterFolder.Length - (strUnterFolder.LastIndexOf("\") + 1)), strUnterFolder.Substring(strUnterFolder.LastIndexOf("\") + 1, strUnterFolder.Length - (strUnterFolder.LastIndexOf("\") + 1)), 3, 3)
+                            .Nodes(0).Nodes(Counter).Nodes.Add("Folder_" & strUnterFolder.Substring(strUnterFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1, strUnterFolder.Length - (strUnterFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strUnterFolder.Substring(strUnterFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1, strUnterFolder.Length - (strUnterFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
                         End With
                     Next
 
                     For Each strFile In Directory.GetFiles(strFolder)
                         With treFile
-                            .Nodes(0).Nodes(Counter).Nodes.Add("File_" & strFile.Substring(strFile.LastIndexOf("\") + 1, strFile.Length - (strFile.LastIndexOf("\") + 1)), strFile.Substring(strFile.LastIndexOf("\") + 1, strFile.Length - (strFile.LastIndexOf("\") + 1)), 4, 4)
+                            .Nodes(0).Nodes(Counter).Nodes.Add("File_" & strFile.Substring(strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFile.Length - (strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strFile.Substring(strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFile.Length - (strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
                         End With
                     Next
                     Counter = Counter + 1
@@ -486,9 +486,9 @@ Partial Public Class frmMain
 
             ' Files are added after all folder nodes, so the Counter indexes used above still
             ' point at folders. This path has no trailing backslash, unlike the root text.
-            For Each strFile In Directory.GetFiles(strCurrentPath.Substring(0, strCurrentPath.LastIndexOf("\")))
+            For Each strFile In Directory.GetFiles(strCurrentPath.Substring(0, strCurrentPath.LastIndexOf(Path.DirectorySeparatorChar)))
                 With treFile
-                    .Nodes(0).Nodes.Add("File_" & strFile.Substring(strFile.LastIndexOf("\") + 1, strFile.Length - (strFile.LastIndexOf("\") + 1)), strFile.Substring(strFile.LastIndexOf("\") + 1, strFile.Length - (strFile.LastIndexOf("\") + 1)), 4, 4)
+                    .Nodes(0).Nodes.Add("File_" & strFile.Substring(strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFile.Length - (strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strFile.Substring(strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFile.Length - (strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
                 End With
             Next
             treFile.EndUpdate()

@@ -135,16 +135,16 @@ Partial Public Class frmMain
                         .Nodes(0).Nodes.Clear()
 
                         ' Pfad Aktualisieren
-                        .Nodes(0).Text = strCurrentPath.Substring(0, strCurrentPath.LastIndexOf("\") + 1)
+                        .Nodes(0).Text = strCurrentPath.Substring(0, strCurrentPath.LastIndexOf(Path.DirectorySeparatorChar) + 1)
                     End With
 
                     ' Ordner Hinzufügen
-                    For Each d As String In System.IO.Directory.GetDirectories(strCurrentPath.Substring(0, strCurrentPath.LastIndexOf("\") + 1))
+                    For Each d As String In System.IO.Directory.GetDirectories(strCurrentPath.Substring(0, strCurrentPath.LastIndexOf(Path.DirectorySeparatorChar) + 1))
                         ' Extra Ordner
                         If d.EndsWith("System Volume Information") Then Continue For
 
                         ' Hauptordner
-                        treFile.Nodes(0).Nodes.Add("Folder_" & d.Substring(d.LastIndexOf("\") + 1, d.Length - (d.LastIndexOf("\") + 1)), d.Substring(d.LastIndexOf("\") + 1, d.Length - (d.LastIndexOf("\") + 1)), 3, 3)
+                        treFile.Nodes(0).Nodes.Add("Folder_" & d.Substring(d.LastIndexOf(Path.DirectorySeparatorChar) + 1, d.Length - (d.LastIndexOf(Path.DirectorySeparatorChar) + 1)), d.Substring(d.LastIndexOf(Path.DirectorySeparatorChar) + 1, d.Length - (d.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
 
 
                         ' Unterordner
@@ -153,19 +153,19 @@ Partial Public Class frmMain
                             ' Nodes(0). This holds because every folder node is added before any
                             ' top-level file node, and a skipped folder is skipped before both the
                             ' add and the increment.
-                            treFile.Nodes(0).Nodes(intDirCount).Nodes.Add("Folder_" & d2.Substring(d2.LastIndexOf("\") + 1, d2.Length - (d2.LastIndexOf("\") + 1)), d2.Substring(d2.LastIndexOf("\") + 1, d2.Length - (d2.LastIndexOf("\") + 1)), 3, 3)
+                            treFile.Nodes(0).Nodes(intDirCount).Nodes.Add("Folder_" & d2.Substring(d2.LastIndexOf(Path.DirectorySeparatorChar) + 1, d2.Length - (d2.LastIndexOf(Path.DirectorySeparatorChar) + 1)), d2.Substring(d2.LastIndexOf(Path.DirectorySeparatorChar) + 1, d2.Length - (d2.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
                         Next
 
                         ' Dateien
                         For Each d3 As String In System.IO.Directory.GetFiles(d)
-                            treFile.Nodes(0).Nodes(intDirCount).Nodes.Add("File_" & d3.Substring(d3.LastIndexOf("\") + 1, d3.Length - (d3.LastIndexOf("\") + 1)), d3.Substring(d3.LastIndexOf("\") + 1, d3.Length - (d3.LastIndexOf("\") + 1)), 4, 4)
+                            treFile.Nodes(0).Nodes(intDirCount).Nodes.Add("File_" & d3.Substring(d3.LastIndexOf(Path.DirectorySeparatorChar) + 1, d3.Length - (d3.LastIndexOf(Path.DirectorySeparatorChar) + 1)), d3.Substring(d3.LastIndexOf(Path.DirectorySeparatorChar) + 1, d3.Length - (d3.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
                         Next
 
                         intDirCount += 1
                     Next
 
                     'Ordnerpfad Extrahieren
-                    strFilePath = strCurrentPath.Substring(0, strCurrentPath.LastIndexOf("\"))
+                    strFilePath = strCurrentPath.Substring(0, strCurrentPath.LastIndexOf(Path.DirectorySeparatorChar))
 
                     ' BugFix 28.5.2011: LW als Laufwerk
                     If Not strFilePath.EndsWith("\") Then strFilePath = strFilePath & "\"
@@ -175,7 +175,7 @@ Partial Public Class frmMain
                         ' The folder path gets a trailing backslash, so for a file in a drive
                         ' root, "C:\x.dsl", the files of "C:\" are listed rather than the
                         ' drive-relative "C:".
-                        treFile.Nodes(0).Nodes.Add("File_" & d.Substring(d.LastIndexOf("\") + 1, d.Length - (d.LastIndexOf("\") + 1)), d.Substring(d.LastIndexOf("\") + 1, d.Length - (d.LastIndexOf("\") + 1)), 4, 4)
+                        treFile.Nodes(0).Nodes.Add("File_" & d.Substring(d.LastIndexOf(Path.DirectorySeparatorChar) + 1, d.Length - (d.LastIndexOf(Path.DirectorySeparatorChar) + 1)), d.Substring(d.LastIndexOf(Path.DirectorySeparatorChar) + 1, d.Length - (d.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
                     Next
 
                     treFile.EndUpdate()
@@ -432,7 +432,7 @@ Partial Public Class frmMain
                 Windows.Forms.Application.DoEvents()
 
                 ' Speichern
-                Dim strDateiname As String = strCurrentPath.Substring(strCurrentPath.LastIndexOf("\"), strCurrentPath.Length - strCurrentPath.LastIndexOf("\"))
+                Dim strDateiname As String = strCurrentPath.Substring(strCurrentPath.LastIndexOf(Path.DirectorySeparatorChar), strCurrentPath.Length - strCurrentPath.LastIndexOf(Path.DirectorySeparatorChar))
                 ' strDateiname keeps its leading backslash ("C:\src\x.dsl" gives "\x.dsl"), so
                 ' strReleaseFolder is joined without adding a separator.
                 txtMain.SaveFile(My.Settings.strReleaseFolder & strDateiname, RichTextBoxStreamType.PlainText)
@@ -562,7 +562,7 @@ Partial Public Class frmMain
                 Windows.Forms.Application.DoEvents()
 
                 ' Speichern
-                Dim strDateiname As String = strCurrentPath.Substring(strCurrentPath.LastIndexOf("\"), strCurrentPath.Length - strCurrentPath.LastIndexOf("\"))
+                Dim strDateiname As String = strCurrentPath.Substring(strCurrentPath.LastIndexOf(Path.DirectorySeparatorChar), strCurrentPath.Length - strCurrentPath.LastIndexOf(Path.DirectorySeparatorChar))
                 txtMain.SaveFile(My.Settings.strReleaseFolder & strDateiname, RichTextBoxStreamType.PlainText)
 
                 ' Compilieren

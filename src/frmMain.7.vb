@@ -25,7 +25,7 @@ Partial Public Class frmMain
 
                 ' LastIndexOf keeps the leading backslash. For example, "C:\src\dsdt.dsl"
                 ' gives "\dsdt.dsl", so strReleaseFolder must not end in a backslash.
-                strScriptName = strCurrentPath.Substring(strCurrentPath.LastIndexOf("\"), strCurrentPath.Length - strCurrentPath.LastIndexOf("\"))
+                strScriptName = strCurrentPath.Substring(strCurrentPath.LastIndexOf(Path.DirectorySeparatorChar), strCurrentPath.Length - strCurrentPath.LastIndexOf(Path.DirectorySeparatorChar))
 
                 ' The compiler works on this saved copy in the release folder, so unsaved
                 ' edits are included and the file at strCurrentPath is left unchanged.
@@ -151,7 +151,7 @@ Partial Public Class frmMain
                 lblState.Visible = True
                 Application.DoEvents()
 
-                strScriptName = strCurrentPath.Substring(strCurrentPath.LastIndexOf("\"), strCurrentPath.Length - strCurrentPath.LastIndexOf("\"))
+                strScriptName = strCurrentPath.Substring(strCurrentPath.LastIndexOf(Path.DirectorySeparatorChar), strCurrentPath.Length - strCurrentPath.LastIndexOf(Path.DirectorySeparatorChar))
                 txtMain.SaveFile(My.Settings.strReleaseFolder & strScriptName, RichTextBoxStreamType.PlainText)
                 myProcess = New System.Diagnostics.Process
                 myProcess.StartInfo.FileName = Application.StartupPath & "\Intel\iasl.exe"
@@ -771,12 +771,12 @@ Partial Public Class frmMain
                     With treFile
                         .BeginUpdate()
                         .Nodes(0).Nodes.Clear()
-                        .Nodes(0).Text = strCurrentPath.Substring(0, strCurrentPath.LastIndexOf("\") + 1)
+                        .Nodes(0).Text = strCurrentPath.Substring(0, strCurrentPath.LastIndexOf(Path.DirectorySeparatorChar) + 1)
                     End With
 
                     ' Only one level of subfolders is listed, plus the files directly inside
                     ' each top-level folder.
-                    Dim strDirectories() As String = IO.Directory.GetDirectories(strCurrentPath.Substring(0, strCurrentPath.LastIndexOf("\") + 1))
+                    Dim strDirectories() As String = IO.Directory.GetDirectories(strCurrentPath.Substring(0, strCurrentPath.LastIndexOf(Path.DirectorySeparatorChar) + 1))
                     For index As Integer = 0 To strDirectories.Length - 1
                         Dim strDirectoryName As String = strDirectories(index)
                         ' This system folder is usually not readable, and GetDirectories on it
@@ -784,7 +784,7 @@ Partial Public Class frmMain
                         If strDirectoryName.EndsWith("System Volume Information") = False Then
                             ' Keys carry "Folder_" or "File_" so a file and a folder with the
                             ' same name get different keys.
-                            treFile.Nodes(0).Nodes.Add("Folder_" & strDirectoryName.Substring(strDirectoryName.LastIndexOf("\") + 1, strDirectoryName.Length - (strDirectoryName.LastIndexOf("\") + 1)), strDirectoryName.Substring(strDirectoryName.LastIndexOf("\") + 1, strDirectoryName.Length - (strDirectoryName.LastIndexOf("\") + 1)), 3, 3)
+                            treFile.Nodes(0).Nodes.Add("Folder_" & strDirectoryName.Substring(strDirectoryName.LastIndexOf(Path.DirectorySeparatorChar) + 1, strDirectoryName.Length - (strDirectoryName.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strDirectoryName.Substring(strDirectoryName.LastIndexOf(Path.DirectorySeparatorChar) + 1, strDirectoryName.Length - (strDirectoryName.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
 
                             'Sub-sub directory
                             Dim strSubDirectories() As String = IO.Directory.GetDirectories(strDirectoryName)
@@ -794,7 +794,7 @@ Partial Public Class frmMain
                                 ' it stays equal to the child-node index even when "System
                                 ' Volume Information" is skipped; using the loop index here
                                 ' would attach children to the wrong folder.
-                                treFile.Nodes(0).Nodes(intDirectory).Nodes.Add("Folder_" & strSubDirectoryName.Substring(strSubDirectoryName.LastIndexOf("\") + 1, strSubDirectoryName.Length - (strSubDirectoryName.LastIndexOf("\") + 1)), strSubDirectoryName.Substring(strSubDirectoryName.LastIndexOf("\") + 1, strSubDirectoryName.Length - (strSubDirectoryName.LastIndexOf("\") + 1)), 3, 3)
+                                treFile.Nodes(0).Nodes(intDirectory).Nodes.Add("Folder_" & strSubDirectoryName.Substring(strSubDirectoryName.LastIndexOf(Path.DirectorySeparatorChar) + 1, strSubDirectoryName.Length - (strSubDirectoryName.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strSubDirectoryName.Substring(strSubDirectoryName.LastIndexOf(Path.DirectorySeparatorChar) + 1, strSubDirectoryName.Length - (strSubDirectoryName.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
 
                             Next
 
@@ -803,7 +803,7 @@ Partial Public Class frmMain
                             Dim strFiles() As String = IO.Directory.GetFiles(strDirectoryName)
                             For index3 As Integer = 0 To strFiles.Length - 1
                                 Dim strFileName As String = strFiles(index3)
-                                treFile.Nodes(0).Nodes(intDirectory).Nodes.Add("File_" & strFileName.Substring(strFileName.LastIndexOf("\") + 1, strFileName.Length - (strFileName.LastIndexOf("\") + 1)), strFileName.Substring(strFileName.LastIndexOf("\") + 1, strFileName.Length - (strFileName.LastIndexOf("\") + 1)), 4, 4)
+                                treFile.Nodes(0).Nodes(intDirectory).Nodes.Add("File_" & strFileName.Substring(strFileName.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFileName.Length - (strFileName.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strFileName.Substring(strFileName.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFileName.Length - (strFileName.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
                             Next
 
 
@@ -815,7 +815,7 @@ Partial Public Class frmMain
                     ' The path is cut before the last backslash and the backslash is added
                     ' back. For "C:\dsdt.dsl" this gives "C:\", because a bare "C:" would mean
                     ' the drive's current folder.
-                    strPath = strCurrentPath.Substring(0, strCurrentPath.LastIndexOf("\"))
+                    strPath = strCurrentPath.Substring(0, strCurrentPath.LastIndexOf(Path.DirectorySeparatorChar))
 
                     If strPath.EndsWith("\") = False Then
                         strPath = strPath & "\"
@@ -824,7 +824,7 @@ Partial Public Class frmMain
                     Dim strCurFiles() As String = IO.Directory.GetFiles(strPath)
                     For index3 As Integer = 0 To strCurFiles.Length - 1
                         Dim strFileName As String = strCurFiles(index3)
-                        treFile.Nodes(0).Nodes.Add("File_" & strFileName.Substring(strFileName.LastIndexOf("\") + 1, strFileName.Length - (strFileName.LastIndexOf("\") + 1)), strFileName.Substring(strFileName.LastIndexOf("\") + 1, strFileName.Length - (strFileName.LastIndexOf("\") + 1)), 4, 4)
+                        treFile.Nodes(0).Nodes.Add("File_" & strFileName.Substring(strFileName.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFileName.Length - (strFileName.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strFileName.Substring(strFileName.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFileName.Length - (strFileName.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
 
                     Next
 

@@ -548,7 +548,7 @@ Partial Public Class frmMain
                     ' LastIndexOf includes the backslash. Example: "C:\x\tool.exe" gives
                     ' "\tool.exe", which is appended to "...\PlugIns". An existing plug-in with
                     ' that name is overwritten.
-                    File.Copy(.FileName, Application.StartupPath & "\PlugIns\" & .FileName.Substring(.FileName.LastIndexOf("\"), .FileName.Length - .FileName.LastIndexOf("\")), True)
+                    File.Copy(.FileName, Application.StartupPath & "\PlugIns\" & .FileName.Substring(.FileName.LastIndexOf(Path.DirectorySeparatorChar), .FileName.Length - .FileName.LastIndexOf(Path.DirectorySeparatorChar)), True)
                     MsgBox("Das Plugin wurde erfolgreich hinzugefügt und wird nach einem Programmneustart verfügbar sein!", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "ZENDADOR Notepad")
                 End If
             End With
@@ -574,19 +574,19 @@ Partial Public Class frmMain
             For Each Packet As String In Directory.GetDirectories(e.Node.FullPath)
                 ' The "Folder_" and "File_" key prefixes keep a folder and a file with the same
                 ' name apart. Image 3 marks folders, 4 marks files.
-                e.Node.Nodes.Add("Folder_" & Packet.Substring(Packet.LastIndexOf("\") + 1, Packet.Length - (Packet.LastIndexOf("\") + 1)), Packet.Substring(Packet.LastIndexOf("\") + 1, Packet.Length - (Packet.LastIndexOf("\") + 1)), 3, 3)
+                e.Node.Nodes.Add("Folder_" & Packet.Substring(Packet.LastIndexOf(Path.DirectorySeparatorChar) + 1, Packet.Length - (Packet.LastIndexOf(Path.DirectorySeparatorChar) + 1)), Packet.Substring(Packet.LastIndexOf(Path.DirectorySeparatorChar) + 1, Packet.Length - (Packet.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
                 For Each subPacket As String In Directory.GetDirectories(Packet)
                     ' intCount indexes the folder node just added. This holds because Clear ran
                     ' first and every folder is added before any file.
-                    e.Node.Nodes(intCount).Nodes.Add("Folder_" & subPacket.Substring(subPacket.LastIndexOf("\") + 1, subPacket.Length - (subPacket.LastIndexOf("\") + 1)), subPacket.Substring(subPacket.LastIndexOf("\") + 1, subPacket.Length - (subPacket.LastIndexOf("\") + 1)), 3, 3)
+                    e.Node.Nodes(intCount).Nodes.Add("Folder_" & subPacket.Substring(subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subPacket.Length - (subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), subPacket.Substring(subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subPacket.Length - (subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
                 Next
                 For Each subsubPacket As String In Directory.GetFiles(Packet)
-                    e.Node.Nodes(intCount).Nodes.Add("File_" & subsubPacket.Substring(subsubPacket.LastIndexOf("\") + 1, subsubPacket.Length - (subsubPacket.LastIndexOf("\") + 1)), subsubPacket.Substring(subsubPacket.LastIndexOf("\") + 1, subsubPacket.Length - (subsubPacket.LastIndexOf("\") + 1)), 4, 4)
+                    e.Node.Nodes(intCount).Nodes.Add("File_" & subsubPacket.Substring(subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subsubPacket.Length - (subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), subsubPacket.Substring(subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subsubPacket.Length - (subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
                 Next
                 intCount += 1
             Next
             For Each File As String In Directory.GetFiles(e.Node.FullPath)
-                e.Node.Nodes.Add("File_" & File.Substring(File.LastIndexOf("\") + 1, File.Length - (File.LastIndexOf("\") + 1)), File.Substring(File.LastIndexOf("\") + 1, File.Length - (File.LastIndexOf("\") + 1)), 4, 4)
+                e.Node.Nodes.Add("File_" & File.Substring(File.LastIndexOf(Path.DirectorySeparatorChar) + 1, File.Length - (File.LastIndexOf(Path.DirectorySeparatorChar) + 1)), File.Substring(File.LastIndexOf(Path.DirectorySeparatorChar) + 1, File.Length - (File.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
             Next
         End If
     End Sub
@@ -602,18 +602,18 @@ Partial Public Class frmMain
                 .Nodes(0).Nodes.Clear()
                 ' Example: "C:\acpi\dsdt.zendador" gives the root text "C:\acpi\", including the
                 ' trailing backslash.
-                .Nodes(0).Text = strCurrentPath.Substring(0, strCurrentPath.LastIndexOf("\") + 1)
+                .Nodes(0).Text = strCurrentPath.Substring(0, strCurrentPath.LastIndexOf(Path.DirectorySeparatorChar) + 1)
             End With
-            For Each Packet As String In Directory.GetDirectories(strCurrentPath.Substring(0, strCurrentPath.LastIndexOf("\") + 1))
+            For Each Packet As String In Directory.GetDirectories(strCurrentPath.Substring(0, strCurrentPath.LastIndexOf(Path.DirectorySeparatorChar) + 1))
                 ' Reading this folder is normally denied. Listing it would throw and abort the
                 ' refresh.
                 If Packet.EndsWith("System Volume Information") = False Then
-                    treFile.Nodes(0).Nodes.Add("Folder_" & Packet.Substring(Packet.LastIndexOf("\") + 1, Packet.Length - (Packet.LastIndexOf("\") + 1)), Packet.Substring(Packet.LastIndexOf("\") + 1, Packet.Length - (Packet.LastIndexOf("\") + 1)), 3, 3)
+                    treFile.Nodes(0).Nodes.Add("Folder_" & Packet.Substring(Packet.LastIndexOf(Path.DirectorySeparatorChar) + 1, Packet.Length - (Packet.LastIndexOf(Path.DirectorySeparatorChar) + 1)), Packet.Substring(Packet.LastIndexOf(Path.DirectorySeparatorChar) + 1, Packet.Length - (Packet.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
                     For Each subPacket As String In Directory.GetDirectories(Packet)
-                        treFile.Nodes(0).Nodes(intCount).Nodes.Add("Folder_" & subPacket.Substring(subPacket.LastIndexOf("\") + 1, subPacket.Length - (subPacket.LastIndexOf("\") + 1)), subPacket.Substring(subPacket.LastIndexOf("\") + 1, subPacket.Length - (subPacket.LastIndexOf("\") + 1)), 3, 3)
+                        treFile.Nodes(0).Nodes(intCount).Nodes.Add("Folder_" & subPacket.Substring(subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subPacket.Length - (subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), subPacket.Substring(subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subPacket.Length - (subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
                     Next
                     For Each subsubPacket As String In Directory.GetFiles(Packet)
-                        treFile.Nodes(0).Nodes(intCount).Nodes.Add("File_" & subsubPacket.Substring(subsubPacket.LastIndexOf("\") + 1, subsubPacket.Length - (subsubPacket.LastIndexOf("\") + 1)), subsubPacket.Substring(subsubPacket.LastIndexOf("\") + 1, subsubPacket.Length - (subsubPacket.LastIndexOf("\") + 1)), 4, 4)
+                        treFile.Nodes(0).Nodes(intCount).Nodes.Add("File_" & subsubPacket.Substring(subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subsubPacket.Length - (subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), subsubPacket.Substring(subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subsubPacket.Length - (subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
                     Next
                     ' Counts only added folders, so it stays equal to the next folder node's index
                     ' even when a folder is skipped.
@@ -621,8 +621,8 @@ Partial Public Class frmMain
                 End If
             Next
             ' Same folder as above, but without the trailing backslash.
-            For Each File As String In Directory.GetFiles(strCurrentPath.Substring(0, strCurrentPath.LastIndexOf("\")))
-                treFile.Nodes(0).Nodes.Add("File_" & File.Substring(File.LastIndexOf("\") + 1, File.Length - (File.LastIndexOf("\") + 1)), File.Substring(File.LastIndexOf("\") + 1, File.Length - (File.LastIndexOf("\") + 1)), 4, 4)
+            For Each File As String In Directory.GetFiles(strCurrentPath.Substring(0, strCurrentPath.LastIndexOf(Path.DirectorySeparatorChar)))
+                treFile.Nodes(0).Nodes.Add("File_" & File.Substring(File.LastIndexOf(Path.DirectorySeparatorChar) + 1, File.Length - (File.LastIndexOf(Path.DirectorySeparatorChar) + 1)), File.Substring(File.LastIndexOf(Path.DirectorySeparatorChar) + 1, File.Length - (File.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
             Next
             treFile.EndUpdate()
             lblState.Visible = False

@@ -28,10 +28,15 @@ Module Ui
         Using done As New ManualResetEventSlim
             work.Add(Sub()
                          Try
+                             WatchDialogs()
                              body()
                          Catch ex As Exception
                              failure = ex
                          Finally
+                             If answers.Count > 0 And failure Is Nothing Then failure = New Exception(answers.Count & " dialog answers were not used")
+                             If unexpected.Count > 0 And failure Is Nothing Then failure = New Exception("Unexpected dialog: " & String.Join(" | ", unexpected))
+                             answers.Clear()
+                             unexpected.Clear()
                              For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                  f.Dispose()
                              Next
@@ -42,6 +47,64 @@ Module Ui
         End Using
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
+
+    Private ReadOnly answers As New Queue(Of Func(Of Form, Boolean))
+    Private answerTimer As System.Windows.Forms.Timer
+
+    ''' <summary>
+    ''' Answers the next modal dialogs (message boxes, file dialogs, the program's own dialogs) in
+    ''' turn, as a user would: each answer acts on the modal form that is open when it is due.
+    ''' </summary>
+    Public Sub Answer(ByVal ParamArray steps As Func(Of Form, Boolean)())
+        For Each s As Func(Of Form, Boolean) In steps
+            answers.Enqueue(s)
+        Next
+        WatchDialogs()
+    End Sub
+
+    Private Sub WatchDialogs()
+        If answerTimer Is Nothing Then
+            answerTimer = New System.Windows.Forms.Timer With {.Interval = 50}
+            AddHandler answerTimer.Tick, Sub()
+                                             Dim modal As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                                             If modal Is Nothing Then Return
+                                             If answers.Count = 0 Then
+                                                 ' A dialog no test step expects: note it and close it, so the run goes on.
+                                                 unexpected.Add(modal.Text & ": " & String.Join(" ", Controls(modal).Select(Function(c) c.Text)))
+                                                 modal.Close()
+                                             ElseIf answers.Peek()(modal) Then
+                                                 answers.Dequeue()
+                                             End If
+                                         End Sub
+        End If
+        answerTimer.Start()
+    End Sub
+
+    Private ReadOnly unexpected As New List(Of String)
+
+    Private Function Controls(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(Controls(c)))
+    End Function
+
+    ''' <summary>Clicks the button with this text (a message box's "Yes", "No", "OK").</summary>
+    Public Function Click(ByVal text As String) As Func(Of Form, Boolean)
+        Return Function(f)
+                   Dim b As Button = Controls(f).OfType(Of Button).FirstOrDefault(Function(x) x.Text = text)
+                   If b Is Nothing Then Return False
+                   b.PerformClick()
+                   Return True
+               End Function
+    End Function
+
+    ''' <summary>Types a path into an open or save file dialog and confirms it.</summary>
+    Public Function FileName(ByVal path As String) As Func(Of Form, Boolean)
+        Return Function(f)
+                   Dim box As ComboBox = Controls(f).OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                   If box Is Nothing Then Return False
+                   box.Text = path
+                   Return Click("Open")(f) OrElse Click("Save")(f)
+               End Function
+    End Function
 
     ''' <summary>Shows the main window as the program does, so that frmMain_Load runs.</summary>
     Public Function StartMain() As frmMain
@@ -60,5 +123,12 @@ Module Ui
             IO.File.WriteAllBytes(path, saved)
         End Try
     End Sub
+
+    ''' <summary>A new empty folder for one test.</summary>
+    Public Function NewFolder() As String
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "zendador-" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(path)
+        Return path
+    End Function
 
 End Module
