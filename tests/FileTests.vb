@@ -60,13 +60,14 @@ Public Class FileTests
     Public Sub NewStartsWithTheFileHeaderWhenItIsSwitchedOn()
         Ui.Run(Sub()
                    Dim f As frmMain = Ui.StartMain()
+                   Dim header As String = My.Settings.strFileHeader
                    My.Settings.booAddHeader = "True"
                    My.Settings.strFileHeader = "// von $$Username$$ am $$Date$$"
                    Try
                        f.barNew.PerformClick()
                    Finally
                        My.Settings.booAddHeader = "False"
-                       My.Settings.Reload()
+                       My.Settings.strFileHeader = header
                    End Try
                    Assert.StartsWith("// von " & My.User.Name & " am " & Date.Now.Date & vbLf & "DefinitionBlock (", f.txtMain.Text)
                End Sub)

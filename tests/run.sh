@@ -15,6 +15,9 @@ dotnet build src/EldeVio.vbproj -nologo -v q
 dotnet build tests/EldeVio.Tests.vbproj -nologo -v q
 cd tests/bin/Debug
 export MONO_IOMAP=all
+# The settings that the tests save go to a folder of their own, new for each run.
+export XDG_DATA_HOME="$PWD/settings"
+rm -rf "$XDG_DATA_HOME"
 set +e
 xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe EldeVio.Tests.dll -noshadow -noappdomain | tee ../../test-output.txt
 rc=${PIPESTATUS[0]}
