@@ -16,4 +16,24 @@ Public Class frmJavaPlugInImmigration
             End If
         End With
     End Sub
+
+    ''' <summary>
+    ''' Brings the JAR in as cmdAddPlugIn_Click in frmMain brings in an .exe; its start parameters are
+    ''' kept beside the copy (Name.jar.parameter) for PlugIn_Click.
+    ''' </summary>
+    Private Sub cmdAddPlugIn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddPlugIn.Click
+        Try
+            Dim strTarget As String = Application.StartupPath & "\PlugIns\" & IO.Path.GetFileName(txtFile.Text)
+            IO.File.Copy(txtFile.Text, strTarget, True)
+            IO.File.WriteAllText(strTarget & ".parameter", txtParameter.Text)
+            MsgBox("Das Plugin wurde erfolgreich hinzugefügt und wird nach einem Programmneustart verfügbar sein!", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "ZENDADOR Notepad")
+            Me.Close()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation Or MsgBoxStyle.OkOnly, "ZENDADOR Notepad")
+        End Try
+    End Sub
+
+    Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
+        Me.Close()
+    End Sub
 End Class

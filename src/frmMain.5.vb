@@ -155,7 +155,7 @@ Partial Public Class frmMain
 
         Dim sTool As String
         For Each sTool In Directory.GetFiles(Application.StartupPath & "\PlugIns")
-            If sTool.EndsWith(".exe") Then
+            If sTool.EndsWith(".exe") Or sTool.EndsWith(".jar") Then
                 ' This strips the folder and the last four characters. For example,
                 ' "...\PlugIns\Tool.exe" becomes "Tool".
                 sTool = sTool.Substring(sTool.LastIndexOf(Path.DirectorySeparatorChar) + 1, sTool.Length - sTool.LastIndexOf(Path.DirectorySeparatorChar) - 5)

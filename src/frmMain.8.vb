@@ -525,6 +525,12 @@ Partial Public Class frmMain
             ' For a ToolStripMenuItem sender, ToString returns its Text, which must equal the exe
             ' name in PlugIns without ".exe".
             .StartInfo.FileName = Application.StartupPath & "\PlugIns\" & sender.ToString & ".exe"
+            ' A Java plug-in (Name.jar) runs with java -jar, its start parameters before these.
+            If Not File.Exists(.StartInfo.FileName) Then
+                Dim strJar As String = Path.Combine(Application.StartupPath, "PlugIns", sender.ToString & ".jar")
+                .StartInfo.Arguments = "-jar """ & strJar & """ " & File.ReadAllText(strJar & ".parameter") & " " & .StartInfo.Arguments
+                .StartInfo.FileName = "java"
+            End If
             .Start()
         End With
     End Sub

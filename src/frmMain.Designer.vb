@@ -1095,7 +1095,6 @@ Partial Class frmMain
         '
         'cmdJavaPlugin
         '
-        Me.cmdJavaPlugin.Enabled = False
         Me.cmdJavaPlugin.Name = "cmdJavaPlugin"
         Me.cmdJavaPlugin.Size = New System.Drawing.Size(189, 22)
         Me.cmdJavaPlugin.Text = "Java PlugIn Immigration"

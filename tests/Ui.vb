@@ -125,9 +125,24 @@ Module Ui
     End Sub
 
     ''' <summary>Raises a control's event as Windows Forms does, through its protected On... method.</summary>
-    Public Sub Raise(ByVal target As Control, ByVal onMethod As String, ByVal args As EventArgs)
+    Public Sub Raise(ByVal target As Object, ByVal onMethod As String, ByVal args As EventArgs)
         target.GetType().GetMethod(onMethod, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
     End Sub
+
+    ''' <summary>Writes a small program (a shell script with its run bit) that appends its arguments to a file.</summary>
+    Public Sub WriteProgram(ByVal path As String, ByVal output As String)
+        IO.File.WriteAllText(path, "#!/bin/sh" & vbLf & "echo ""$@"" >> '" & output & "'" & vbLf)
+        Process.Start("chmod", "+x """ & path & """").WaitForExit()
+    End Sub
+
+    ''' <summary>Waits up to ten seconds for a program to write the file, then returns its text.</summary>
+    Public Function WaitForFile(ByVal path As String) As String
+        For i As Integer = 1 To 100
+            If IO.File.Exists(path) AndAlso IO.File.ReadAllText(path).EndsWith(vbLf) Then Return IO.File.ReadAllText(path)
+            Threading.Thread.Sleep(100)
+        Next
+        Throw New TimeoutException("nothing was written to " & path)
+    End Function
 
     ''' <summary>A new empty folder for one test.</summary>
     Public Function NewFolder() As String
