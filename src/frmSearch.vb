@@ -31,6 +31,8 @@ Public Class frmSearch
             MsgBox("Keine Suchergebnisse gefunden!", MsgBoxStyle.Information, "ZENDADOR Notepad")
         Else
             intPos = frmMain.txtMain.Find(txtSearchString.Text, intPos, intSearchOptions)
+            ' Mono's Find does not select the hit itself.
+            frmMain.txtMain.Select(intPos, txtSearchString.Text.Length)
             frmMain.txtMain.Focus()
             ' The next search starts one past this hit's start, so the same hit is not found
             ' again.
@@ -78,6 +80,8 @@ Public Class frmSearch
             MsgBox("Keine Suchergebnisse gefunden!", MsgBoxStyle.Information, "ZENDADOR Notepad")
         Else
             intPos = frmMain.txtMain.Find(txtSearchString.Text, intPos, intSearchOptions)
+            ' Mono's Find does not select the hit itself.
+            frmMain.txtMain.Select(intPos, txtSearchString.Text.Length)
             frmMain.txtMain.Focus()
             frmMain.txtMain.SelectedText = txtReplaceString.Text
             intPos = intPos + 1

@@ -140,6 +140,9 @@ Module mdlHighlighting
             ' wrapping below must keep its own.
             HighlightWholeText = HighlightWholeText.Replace("{", "\{")
             HighlightWholeText = HighlightWholeText.Replace("}", "\}")
+            ' Characters beyond ASCII (the umlauts of German comments) go in as \uN escapes, which
+            ' every RTF reader takes; Mono turns raw ones into "?".
+            HighlightWholeText = Regex.Replace(HighlightWholeText, "[^\x00-\x7F]", Function(m As Match) "\u" & AscW(m.Value) & "?")
 
 
             'Ende des Syntaxhighlighting.
