@@ -406,6 +406,7 @@ Partial Public Class frmMain
         treTextExplorer.EndUpdate()
     End Sub
 
+    ' The jumps below select each hit themselves as well, since Mono's Find does not.
     '//explorer-doubleclick
     Private Sub treTextExplorer_NodeMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs) Handles treTextExplorer.NodeMouseDoubleClick
         Dim stringSearchOptions As RichTextBoxFinds = WholeWord
@@ -416,16 +417,16 @@ Partial Public Class frmMain
                 If .FullPath.Substring(0, 6) = "Device" Then
                     ' Find without a start index searches from the top, so the jump goes to the
                     ' first "Device (NAME)" written with one space before the parenthesis.
-                    txtMain.Find("Device (" & .Name.Trim & ")", stringSearchOptions)
+                    txtMain.Select(txtMain.Find("Device (" & .Name.Trim & ")", stringSearchOptions), ("Device (" & .Name.Trim & ")").Length)
                     txtMain.Focus()
                 ElseIf .FullPath.Substring(0, 5) = "Scope" Then
-                    txtMain.Find("Scope (" & .Name.Trim & ")", stringSearchOptions)
+                    txtMain.Select(txtMain.Find("Scope (" & .Name.Trim & ")", stringSearchOptions), ("Scope (" & .Name.Trim & ")").Length)
                     txtMain.Focus()
                 ElseIf .FullPath.Substring(0, 6) = "Method" Then
                     ' Turns the node name back into source form: " _STA (0)" trimmed and replaced
                     ' gives "Method (_STA, 0". The source must have exactly one space after the
                     ' keyword for this to match.
-                    txtMain.Find("Method (" & .Name.Trim.Replace(" (", ", "), stringSearchOptions)
+                    txtMain.Select(txtMain.Find("Method (" & .Name.Trim.Replace(" (", ", "), stringSearchOptions), ("Method (" & .Name.Trim.Replace(" (", ", ")).Length)
                     txtMain.Focus()
                 End If
             End If
@@ -439,6 +440,8 @@ Partial Public Class frmMain
             ' forward.
             If txtMain.Find("Method", txtMain.SelectionStart + 1, WholeWord) < 0 Then
                 MsgBox("Es wurde keine Methode gefunden!", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "ZENDADOR Notepad")
+            Else
+                txtMain.Select(txtMain.Find("Method", txtMain.SelectionStart + 1, WholeWord), 6)
             End If
         Else
             MsgBox("Es wurde keine Methode gefunden!", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "ZENDADOR Notepad")
@@ -452,6 +455,8 @@ Partial Public Class frmMain
             ' it.
             If txtMain.Find("Method", 0, txtMain.SelectionStart, RichTextBoxFinds.Reverse) < 0 Then
                 MsgBox("Es wurde keine Methode gefunden!", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "ZENDADOR Notepad")
+            Else
+                txtMain.Select(txtMain.Find("Method", 0, txtMain.SelectionStart, RichTextBoxFinds.Reverse), 6)
             End If
         Else
             MsgBox("Es wurde keine Methode gefunden!", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "ZENDADOR Notepad")
@@ -462,6 +467,8 @@ Partial Public Class frmMain
         If txtMain.Text <> Nothing Then
             If txtMain.Find("Device", txtMain.SelectionStart + 1, WholeWord) < 0 Then
                 MsgBox("Es wurde kein Device gefunden!", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "ZENDADOR Notepad")
+            Else
+                txtMain.Select(txtMain.Find("Device", txtMain.SelectionStart + 1, WholeWord), 6)
             End If
         Else
             MsgBox("Es wurde kein Device gefunden!", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "ZENDADOR Notepad")
@@ -472,6 +479,8 @@ Partial Public Class frmMain
         If txtMain.Text <> Nothing Then
             If txtMain.Find("Scope", txtMain.SelectionStart + 1, WholeWord) < 0 Then
                 MsgBox("Es wurde kein Scope gefunden!", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "ZENDADOR Notepad")
+            Else
+                txtMain.Select(txtMain.Find("Scope", txtMain.SelectionStart + 1, WholeWord), 5)
             End If
         Else
             MsgBox("Es wurde kein Scope gefunden!", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "ZENDADOR Notepad")
@@ -483,6 +492,8 @@ Partial Public Class frmMain
         If txtMain.Text <> Nothing Then
             If txtMain.Find("Device", 0, txtMain.SelectionStart, RichTextBoxFinds.Reverse) < 0 Then
                 MsgBox("Es wurde kein Device gefunden!", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "ZENDADOR Notepad")
+            Else
+                txtMain.Select(txtMain.Find("Device", 0, txtMain.SelectionStart, RichTextBoxFinds.Reverse), 6)
             End If
         Else
             MsgBox("Es wurde kein Device gefunden!", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "ZENDADOR Notepad")
@@ -493,6 +504,8 @@ Partial Public Class frmMain
         If txtMain.Text <> Nothing Then
             If txtMain.Find("Scope", 0, txtMain.SelectionStart, RichTextBoxFinds.Reverse) < 0 Then
                 MsgBox("Es wurde kein Scope gefunden!", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "ZENDADOR Notepad")
+            Else
+                txtMain.Select(txtMain.Find("Scope", 0, txtMain.SelectionStart, RichTextBoxFinds.Reverse), 5)
             End If
         Else
             MsgBox("Es wurde kein Scope gefunden!", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "ZENDADOR Notepad")

@@ -568,8 +568,14 @@ Partial Public Class frmMain
                             .SelectionColor = FarbCode 'The Speed is because only the string is colored
 
                             ' A matched word is rewritten in the list's spelling, so typed case is
-                            ' normalised.
-                            If strName <> Nothing Then .SelectedText = strName
+                            ' normalised. Mono gives the new text the colour before it, so the word
+                            ' is coloured once more.
+                            If strName <> Nothing Then
+                                .SelectedText = strName
+                                .Select(startnum, strName.Length)
+                                .SelectionColor = FarbCode
+                                .Select(startnum + strName.Length, 0)
+                            End If
                             .SelectionLength = 0
                         End With
 
