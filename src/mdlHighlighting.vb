@@ -27,7 +27,8 @@ Module mdlHighlighting
         'Case ColorTable = 4  -> Grün (Kommentare)
         'Case ColorTable = 5  -> Orange
 
-        RTF_First = "\plain\f2\fs20 " 'Behandelte Wörter
+        ' \cf1 sets black again after a keyword: Mono's \plain leaves the colour as it was.
+        RTF_First = "\plain\f2\fs20\cf1 " 'Behandelte Wörter
 
         FontstyleSt = "\deflang1031\pard"
 
@@ -97,9 +98,9 @@ Module mdlHighlighting
                                              Replace(RTF_First, "") & _
                                              RTF_First _
                                              & HighlightWholeText.Substring(Kommentar1_Stopp, HighlightWholeText.Length - Kommentar1_Stopp)
-                        ' 22 is the 15 characters of RTF_First plus the 5 of "\cf4 " plus 2, so
+                        ' 26 is the 19 characters of RTF_First plus the 5 of "\cf4 " plus 2, so
                         ' the scan resumes just past this "//" at its new position.
-                        Kommentar1_Start += 22
+                        Kommentar1_Start += 26
                     End If
 
                 Loop
@@ -126,7 +127,7 @@ Module mdlHighlighting
                                              Replace(RTF_First, "") & _
                                              RTF_First _
                                              & HighlightWholeText.Substring(Kommentar2_Stopp + 2, HighlightWholeText.Length - (Kommentar2_Stopp + 2))
-                        Kommentar2_Start += 22
+                        Kommentar2_Start += 26
                     End If
 
                 Loop

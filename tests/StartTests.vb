@@ -8,6 +8,8 @@ Public Class StartTests
                    Assert.StartsWith("DefinitionBlock (""<Dateiname>.aml""", f.txtMain.Text)
                    f.txtMain.Select(0, 3)
                    Assert.Equal(Color.Blue.ToArgb, f.txtMain.SelectionColor.ToArgb)
+                   f.txtMain.Select(16, 3)
+                   Assert.Equal(Color.Black.ToArgb, f.txtMain.SelectionColor.ToArgb)
                    Assert.Equal(New String() {"GNU GPL v2", "BSD"}, f.cmdLicenseTemplates.DropDownItems.Cast(Of ToolStripItem).Select(Function(i) i.Text).Where(Function(t) t = "GNU GPL v2" Or t = "BSD").ToArray)
                    Assert.Equal(New String() {"Methode", "Gerät"}, f.cmdSourceCodeTemplates.DropDownItems.Cast(Of ToolStripItem).Select(Function(i) i.Text).Where(Function(t) t = "Methode" Or t = "Gerät").ToArray)
                    Assert.Equal("Unbekannt - ZENDADOR Notepad", f.Text)

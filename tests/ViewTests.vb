@@ -106,6 +106,7 @@ Public Class ViewTests
                    f.cmdRefreshHighlighting.PerformClick()
                    Assert.Equal("Store (One, Local0) // Device", Text(f))
                    Assert.Equal(Color.Blue.ToArgb, ColorAt(f, 0))
+                   Assert.Equal(Color.Black.ToArgb, ColorAt(f, 6))
                    Assert.Equal(Color.Red.ToArgb, ColorAt(f, 7))
                    Assert.Equal(Color.Green.ToArgb, ColorAt(f, 25))
                End Sub)
