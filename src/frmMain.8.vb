@@ -257,6 +257,8 @@ Partial Public Class frmMain
             Dim intLineEnUP As Integer = txtMain.GetLineFromCharIndex(intLineEnd)
             intLineEnd += txtMain.Lines(txtMain.GetLineFromCharIndex(txtMain.SelectionStart + txtMain.SelectionLength - 1)).Length
             If intLineStart = intLineEnd + 1 Then
+                ' intLineEnd is the previous line's end here: the caret's line ends the reselect.
+                intLineEnd = intLineStart + txtMain.Lines(intLineStUP).Length - 1
                 txtMain.Select(intLineStart, txtMain.Lines(intLineStUP).Length)
                 ' Only a "//" at the very start of the line is removed. An indented "  //" stays.
                 If txtMain.SelectedText.StartsWith("//") Then

@@ -261,8 +261,10 @@ Partial Public Class frmMain
 
         ' Test, ob SHIFT-TAB gedrückt wurde...
         If e.KeyCode = Keys.Tab Then
-            ' Only Shift alone counts as Shift+Tab; any other modifier combination indents to the
-            ' right.
+            ' Handled keeps the text box from putting in a tab of its own; only TabRight and
+            ' TabLeft indent. Only Shift alone counts as Shift+Tab; any other modifier combination
+            ' indents to the right.
+            e.Handled = True
             If e.Modifiers = Keys.Shift Then
                 TabLeft()
                 booDoKeyUp = False
@@ -482,8 +484,9 @@ Partial Public Class frmMain
                     .SelectionStart = txtMain.GetFirstCharIndexFromLine(lngCurLine + 1)
                     .SelectionLength = txtMain.Lines(lngCurLine + 1).Length
                     ' Removing the RTF paragraph marks keeps the replacement from adding a line
-                    ' break to the document, so the line count stays unchanged.
-                    .SelectedRtf = HighlightWholeText(txtMain.SelectedText + vbNewLine).Replace("\" & "par ", Nothing)
+                    ' break to the document, so the line count stays unchanged. An empty line has
+                    ' nothing to colour.
+                    If .SelectionLength > 0 Then .SelectedRtf = HighlightWholeText(txtMain.SelectedText + vbNewLine).Replace("\" & "par ", Nothing)
                     .SelectionLength = 0 'Deselect
                     .SelectionStart = CurLen
                 End With

@@ -209,6 +209,19 @@ Public Class EditTests
     End Sub
 
     <Fact>
+    Public Sub TabKeyIndentsWithoutATabCharacter()
+        ' Through the text box's own key handling, which under Mono puts a tab in at KeyDown
+        ' unless the program marks the key handled.
+        Ui.Run(Sub()
+                   Dim f As frmMain = Ui.StartMain()
+                   f.txtMain.Text = "{" & vbLf & "Name (A, 1)"
+                   f.txtMain.Select(2, 0)
+                   f.txtMain.GetType().GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.txtMain, {Message.Create(f.txtMain.Handle, &H100, New IntPtr(Keys.Tab), IntPtr.Zero)})
+                   Assert.Equal("{" & vbLf & "    Name (A, 1)", Text(f))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CommentOutAndInByMenuAndToolbar()
         ' The menu's cmdCommentIn reads "Auswahl auskommentieren", cmdCommentOut takes it back.
         Ui.Run(Sub()
@@ -224,6 +237,11 @@ Public Class EditTests
                        f.txtMain.SelectAll()
                        comment(1).PerformClick()
                        Assert.Equal("{" & vbLf & "//Name (A, 1)", Text(f).TrimEnd(vbLf))
+                       ' Commenting in one line with the caret at its start and nothing selected.
+                       f.txtMain.Text = "{" & vbLf & "//Name (A, 1)"
+                       f.txtMain.Select(2, 0)
+                       comment(1).PerformClick()
+                       Assert.Equal("{" & vbLf & "Name (A, 1)", Text(f))
                    Next
                End Sub)
     End Sub

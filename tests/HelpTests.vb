@@ -30,11 +30,13 @@ Public Class HelpTests
     End Sub
 
     <Fact>
-    Public Sub AboutOpensAndCloses()
+    Public Sub AboutShowsItsLicenceAndCloses()
         Ui.Run(Sub()
                    Dim f As frmMain = Ui.StartMain()
                    f.cmdAbout.PerformClick()
                    Assert.True(My.Forms.frmAbout.Visible)
+                   Assert.StartsWith("This program is free software", My.Forms.frmAbout.txtLicence.Text)
+                   Assert.Contains("iasl", My.Forms.frmAbout.txtThanks.Text)
                    My.Forms.frmAbout.cmdClose.PerformClick()
                    Assert.DoesNotContain(Application.OpenForms.Cast(Of Form), Function(x) TypeOf x Is frmAbout)
                    Assert.Equal("http://zendador-notepad.sourceforge.net/", My.Settings.strProjectURL)

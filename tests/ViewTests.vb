@@ -208,6 +208,11 @@ Public Class ViewTests
                    f.txtMain.Select(10, 0)
                    Key(f, "OnKeyUp", Keys.Enter)
                    Assert.Equal("        }" & vbLf & "    ", Text(f))
+                   ' Enter after the last closer leaves an empty last line, with nothing to colour.
+                   f.txtMain.Text = "}" & vbLf
+                   f.txtMain.Select(2, 0)
+                   Key(f, "OnKeyUp", Keys.Enter)
+                   Assert.Equal("}" & vbLf, Text(f))
                    f.txtMain.Text = "Name ("
                    f.txtMain.Select(6, 0)
                    Key(f, "OnKeyUp", Keys.D8 Or Keys.Shift)
