@@ -18,10 +18,9 @@ Public Class frmCompilerOptionen
     Private Sub cmdOpenDebug_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOpenDebug.Click
         With dlgFolder
             .Description = "Verzeichnis für Debugausgabe wählen"
-            ' The result of ShowDialog is not checked. Cancelling leaves SelectedPath as it was,
-            ' so an empty path leaves the field unchanged.
-            .ShowDialog()
-            If Not .SelectedPath = vbNullString Then
+            ' The dialog is shared with the release folder, so only a confirmed, non-empty path
+            ' changes the field.
+            If .ShowDialog() = DialogResult.OK AndAlso Not .SelectedPath = vbNullString Then
                 txtDebug.Text = .SelectedPath
             End If
         End With
@@ -30,8 +29,7 @@ Public Class frmCompilerOptionen
     Private Sub cmdOpenRelease_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOpenRelease.Click
         With dlgFolder
             .Description = "Verzeichnis für Releaseausgabe wählen"
-            .ShowDialog()
-            If Not .SelectedPath = vbNullString Then
+            If .ShowDialog() = DialogResult.OK AndAlso Not .SelectedPath = vbNullString Then
                 txtRelease.Text = .SelectedPath
             End If
         End With

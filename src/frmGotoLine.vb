@@ -8,11 +8,9 @@ Public Class frmGotoLine
 
     Private Sub cmdGoto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGoto.Click
         Dim intLine As Integer
-        ' Empty or non-numeric input only shows a warning and leaves the dialog open for another
-        ' try.
-        If Me.txtLine.Text <> Nothing And IsNumeric(Me.txtLine.Text) Then
-            intLine = Int32.Parse(Me.txtLine.Text)
-
+        ' Empty input, or input that is no whole number within the Integer range, only shows a
+        ' warning and leaves the dialog open for another try.
+        If Me.txtLine.Text <> Nothing And Int32.TryParse(Me.txtLine.Text, intLine) Then
             If intLine > 0 And intLine <= frmMain.txtMain.Lines.GetUpperBound(0) + 1 Then
                 frmMain.txtMain.SelectionStart = frmMain.txtMain.GetFirstCharIndexFromLine(intLine - 1)
                 Me.Close()

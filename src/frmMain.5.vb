@@ -6,7 +6,7 @@ Partial Public Class frmMain
 
 #Region "Form-Events"
     Private Sub InitKeywords()
-        Dim XMLDatei As New FileStream(Application.StartupPath & "\KeyWords.api", FileMode.Open)
+        Dim XMLDatei As New FileStream(Application.StartupPath & "\KeyWords.api", FileMode.Open, FileAccess.Read)
         Dim XMLStreamReader As New StreamReader(XMLDatei)
 
         Dim intCount As Integer = 0
@@ -23,7 +23,7 @@ Partial Public Class frmMain
         Dim EntryCounter As Integer = 0
         Dim currentLine As String = Nothing 'Für XML-Stream
         Dim currentVal(4) As String
-        XMLDatei = New FileStream(Application.StartupPath & "\KeyWords.api", FileMode.Open)
+        XMLDatei = New FileStream(Application.StartupPath & "\KeyWords.api", FileMode.Open, FileAccess.Read)
         XMLStreamReader = New StreamReader(XMLDatei)
 
         ' The array is sized by the first pass, so it has one entry per line, blank lines
@@ -61,8 +61,8 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' The user is asked only when there are unsaved edits. Answering No, or leaving the save
-    ''' dialog without a file name, still closes the form.
+    ''' The user is asked only when there are unsaved edits. Answering No, or cancelling the save
+    ''' dialog, still closes the form.
     ''' </summary>
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If booIsEdit Then
@@ -81,8 +81,7 @@ Partial Public Class frmMain
                 Else
                     ' There is no path yet, so the file dialog picks one before saving.
                     With dlgFile
-                        .ShowDialog()
-                        If .FileName <> Nothing Then
+                        If .ShowDialog() = DialogResult.OK AndAlso .FileName <> Nothing Then
                             txtMain.SaveFile(.FileName, PlainText)
                             strCurrentPath = .FileName
                             With Me
@@ -267,6 +266,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmdDebuggen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDebuggen.Click
+        Dim XMLDatei As FileStream = Nothing
         Try
             lblState.Text = "Debug wird durchgeführt"
             lblState.Visible = True
@@ -286,7 +286,7 @@ Partial Public Class frmMain
             ' if it is missing the error goes to the message box.
             p.WaitForExit()
 
-            Dim XMLDatei As New FileStream(My.Settings.strDebugFolder & "\" & "Source.txt", FileMode.Open)
+            XMLDatei = New FileStream(My.Settings.strDebugFolder & "\" & "Source.txt", FileMode.Open)
             Dim XMLStreamReader As New StreamReader(XMLDatei)
 
             Dim EntryCounterErrors As Integer = 0
@@ -420,6 +420,7 @@ Partial Public Class frmMain
 
 
         Catch objException As Exception
+            If XMLDatei IsNot Nothing Then XMLDatei.Close()
             MsgBox(objException.Message, MsgBoxStyle.Exclamation, "ZENDADOR Notepad")
         End Try
         ' The label is hidden both after success and after an error.
@@ -429,8 +430,7 @@ Partial Public Class frmMain
     Private Sub cmdSaveAs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveAs.Click
         Dim strFolder As String
         With dlgFile
-            .ShowDialog()
-            If .FileName <> Nothing Then
+            If .ShowDialog() = DialogResult.OK AndAlso .FileName <> Nothing Then
                 txtMain.SaveFile(.FileName, PlainText)
                 strCurrentPath = .FileName
                 With Me

@@ -20,7 +20,7 @@ Partial Public Class frmMain
                         ' DoEvents lets the status label repaint before the blocking file read.
                         Windows.Forms.Application.DoEvents()
 
-                        Dim fs As New FileStream(.dlgFileOpen.FileName, FileMode.Open)
+                        Dim fs As New FileStream(.dlgFileOpen.FileName, FileMode.Open, FileAccess.Read)
                         Dim r As New StreamReader(fs)
 
                         Data = r.ReadToEnd
@@ -68,7 +68,7 @@ Partial Public Class frmMain
                         ' increment below moves the start past the current match so the same match
                         ' is not found again.
                         intPos = txtMain.Find("Method", intPos, fndTemp)
-                        If intPos > 0 Then
+                        If intPos >= 0 Then
                             ' Zeile
                             strTemp = txtMain.Lines(txtMain.GetLineFromCharIndex(intPos)).Trim
 
@@ -78,9 +78,8 @@ Partial Public Class frmMain
 
                             ' Turns the cleaned line into "name (argument)": "Method (_STA, 0)"
                             ' becomes "_STA, 0" after the replacements and then "_STA (0)". A line
-                            ' without a comma makes Substring throw, which ends the whole refresh
-                            ' in the Catch.
-                            strTemp = strTemp.Substring(0, strTemp.IndexOf(",")) & " (" & strTemp.Substring(strTemp.IndexOf(",") + 1, strTemp.Length - (strTemp.IndexOf(",") + 1)).Trim & ")"
+                            ' without a comma, "Method (_STA)", keeps just the name.
+                            If strTemp.Contains(",") Then strTemp = strTemp.Substring(0, strTemp.IndexOf(",")) & " (" & strTemp.Substring(strTemp.IndexOf(",") + 1, strTemp.Length - (strTemp.IndexOf(",") + 1)).Trim & ")"
 
                             ' Key and text are the same. TreeNodeCollection accepts duplicate
                             ' keys, so a name that occurs twice is listed twice.
@@ -93,7 +92,7 @@ Partial Public Class frmMain
                     intPos = 0
                     While intPos >= 0
                         intPos = txtMain.Find("Scope", intPos, fndTemp)
-                        If intPos > 0 Then
+                        If intPos >= 0 Then
                             ' Zeile
                             strTemp = txtMain.Lines(txtMain.GetLineFromCharIndex(intPos)).Trim
 
@@ -109,7 +108,7 @@ Partial Public Class frmMain
                     intPos = 0
                     While intPos >= 0
                         intPos = txtMain.Find("Device", intPos, fndTemp)
-                        If intPos > 0 Then
+                        If intPos >= 0 Then
                             ' Zeile
                             strTemp = txtMain.Lines(txtMain.GetLineFromCharIndex(intPos)).Trim
 
@@ -426,6 +425,7 @@ Partial Public Class frmMain
         If strCurrentPath <> Nothing Then
             Dim intErrorCount As Integer
             Dim intWarningCount As Integer
+            Dim fs As FileStream = Nothing
             Try
                 lblState.Text = "Release wird erzeugt"
                 lblState.Visible = True
@@ -457,7 +457,7 @@ Partial Public Class frmMain
                 ' The last three characters of the name are replaced, so "x.dsl" becomes "x.txt".
                 ' A source name without a three-character extension gives a different listing
                 ' name, and opening it fails into the Catch.
-                Dim fs As New FileStream(strFullFilename.Substring(0, strFullFilename.Length - 3) & "txt", FileMode.Open)
+                fs = New FileStream(strFullFilename.Substring(0, strFullFilename.Length - 3) & "txt", FileMode.Open)
                 Dim rstream As New StreamReader(fs)
 
                 ' Fehlerzähler Löschen
@@ -544,6 +544,7 @@ Partial Public Class frmMain
                 MsgBox("Release wurde in """ & My.Settings.strReleaseFolder & """ erstellt!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "ZENDADOR Notepad")
 
             Catch ex As Exception
+                If fs IsNot Nothing Then fs.Close()
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "ZENDADOR Notepad")
             End Try
             lblState.Visible = False
@@ -556,6 +557,7 @@ Partial Public Class frmMain
         If strCurrentPath <> Nothing Then
             Dim intErrorCount As Integer
             Dim intWarningCount As Integer
+            Dim fs As FileStream = Nothing
             Try
                 lblState.Text = "Release wird erzeugt"
                 lblState.Visible = True
@@ -575,7 +577,7 @@ Partial Public Class frmMain
 
                 ' Liste Öffnen
                 Dim strFullFilename As String = My.Settings.strReleaseFolder & strDateiname
-                Dim fs As New FileStream(strFullFilename.Substring(0, strFullFilename.Length - 3) & "txt", FileMode.Open)
+                fs = New FileStream(strFullFilename.Substring(0, strFullFilename.Length - 3) & "txt", FileMode.Open)
                 Dim rstream As New StreamReader(fs)
 
                 ' Fehlerzähler Löschen
@@ -643,6 +645,7 @@ Partial Public Class frmMain
                 MsgBox("Release wurde in """ & My.Settings.strReleaseFolder & """ erstellt!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "ZENDADOR Notepad")
 
             Catch ex As Exception
+                If fs IsNot Nothing Then fs.Close()
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "ZENDADOR Notepad")
             End Try
             lblState.Visible = False

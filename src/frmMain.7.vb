@@ -8,10 +8,10 @@ Partial Public Class frmMain
 
     Private Sub cmdCreateAssemblerHex_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCreateAssemblerHex.Click
         If strCurrentPath <> vbNullString Then
+            Dim File As FileStream = Nothing
             Try
                 Dim intErrors, intWarnings As Integer
                 Dim Reader As StreamReader
-                Dim File As FileStream
                 Dim myProcess As Process
                 Dim strErrorPath As String
                 Dim strCurrentLine, strKind As String
@@ -125,6 +125,7 @@ Partial Public Class frmMain
                 MsgBox("Release wurde in " & Chr(34) & My.Settings.strReleaseFolder & Chr(34) & " erstellt!", MsgBoxStyle.Information, "ZENDADOR Notepad")
 
             Catch ex As Exception
+                If File IsNot Nothing Then File.Close()
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, "ZENDADOR Notepad")
             End Try
 
@@ -138,10 +139,10 @@ Partial Public Class frmMain
     Private Sub cmdCreateCHex_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCreateCHex.Click
         If strCurrentPath <> vbNullString Then
 
+            Dim File As FileStream = Nothing
             Try
                 Dim intErrors, intWarnings As Integer
                 Dim Reader As StreamReader
-                Dim File As FileStream
                 Dim myProcess As Process
                 Dim strErrorPath As String
                 Dim strCurrentLine, strKind As String
@@ -227,6 +228,7 @@ Partial Public Class frmMain
                 MsgBox("Release wurde in " & Chr(34) & My.Settings.strReleaseFolder & Chr(34) & " erstellt!", MsgBoxStyle.Information, "ZENDADOR Notepad")
 
             Catch ex As Exception
+                If File IsNot Nothing Then File.Close()
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, "ZENDADOR Notepad")
             End Try
 
@@ -456,9 +458,9 @@ Partial Public Class frmMain
 #Region "ZENDADOR Debugging"
     Private Sub barDebug_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles barDebug.Click
 
+        Dim Debugging As FileStream = Nothing
         Try
             Dim DebugReader As StreamReader
-            Dim Debugging As FileStream
             Dim myProcess As Process
             Dim strDebugPath As String
             Dim strCurrentLine, strKind As String
@@ -598,6 +600,7 @@ Partial Public Class frmMain
             End With
 
         Catch ex As Exception
+            If Debugging IsNot Nothing Then Debugging.Close()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "ZENDADOR Notepad")
         End Try
 
@@ -656,9 +659,7 @@ Partial Public Class frmMain
             Dim intDirectory As Integer
 
             With dlgFileOpen
-                .ShowDialog()
-
-                If .FileName <> vbNullString Then
+                If .ShowDialog() = DialogResult.OK AndAlso .FileName <> vbNullString Then
                     With Me
                         .lblState.Visible = True
                         .lblState.Text = "Aktion: Lade ZENDADOR Datei"
@@ -668,7 +669,7 @@ Partial Public Class frmMain
                         Dim f As FileStream
 
 
-                        f = New FileStream(.dlgFileOpen.FileName, FileMode.Open)
+                        f = New FileStream(.dlgFileOpen.FileName, FileMode.Open, FileAccess.Read)
                         Reader = New StreamReader(f)
                         strBuffer = Reader.ReadToEnd
 
@@ -707,15 +708,16 @@ Partial Public Class frmMain
                         ' MatchCase finds every occurrence of "Method", including inside
                         ' comments and longer names; each one adds a node.
                         intCharIndex = txtMain.Find("Method", intCharIndex, FindOptions)
-                        If intCharIndex > 0 Then
+                        If intCharIndex >= 0 Then
 
                             strCaption = txtMain.Lines(txtMain.GetLineFromCharIndex(intCharIndex)).Trim
                             strCaption = strCaption.Replace("Method", "")
                             strCaption = strCaption.Replace("(", "")
                             strCaption = strCaption.Replace(")", "")
                             ' For example, the trimmed line "Method (MTH1, 2)" becomes " MTH1,
-                            ' 2" after the removals and then " MTH1 (2)".
-                            strCaption = strCaption.Substring(0, strCaption.IndexOf(",")) & " (" & strCaption.Substring(strCaption.IndexOf(",") + 1, strCaption.Length - (strCaption.IndexOf(",") + 1)).Trim & ")"
+                            ' 2" after the removals and then " MTH1 (2)". Without a comma only
+                            ' the name stays.
+                            If strCaption.Contains(",") Then strCaption = strCaption.Substring(0, strCaption.IndexOf(",")) & " (" & strCaption.Substring(strCaption.IndexOf(",") + 1, strCaption.Length - (strCaption.IndexOf(",") + 1)).Trim & ")"
                             treTextExplorer.Nodes(1).Nodes.Add(strCaption, strCaption, 0, 0)
 
 
@@ -729,7 +731,7 @@ Partial Public Class frmMain
                     intCharIndex = 0
                     Do While intCharIndex >= 0
                         intCharIndex = txtMain.Find("Scope", intCharIndex, FindOptions)
-                        If intCharIndex > 0 Then
+                        If intCharIndex >= 0 Then
                             strCaption = txtMain.Lines(txtMain.GetLineFromCharIndex(intCharIndex)).Trim
                             strCaption = strCaption.Replace("Scope", "")
                             strCaption = strCaption.Replace("(", "")
@@ -747,7 +749,7 @@ Partial Public Class frmMain
 
                     Do While intCharIndex >= 0
                         intCharIndex = txtMain.Find("Device", intCharIndex, FindOptions)
-                        If intCharIndex > 0 Then
+                        If intCharIndex >= 0 Then
                             strCaption = txtMain.Lines(txtMain.GetLineFromCharIndex(intCharIndex)).Trim
                             strCaption = strCaption.Replace("Device", "")
                             strCaption = strCaption.Replace("(", "")

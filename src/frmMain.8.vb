@@ -364,15 +364,15 @@ Partial Public Class frmMain
         ' startindex begins at 0. Find returns -1 when nothing more matches, which ends the loop.
         Do Until startindex < 0
             startindex = txtMain.Find("Method", startindex, stringSearchOptions)
-            If startindex > 0 Then
+            If startindex >= 0 Then
                 strNodeName = txtMain.Lines(txtMain.GetLineFromCharIndex(startindex)).Trim
                 strNodeName = strNodeName.Replace("Method", "")
                 strNodeName = strNodeName.Replace("(", "")
                 strNodeName = strNodeName.Replace(")", "")
                 ' Worked example: "Method (_STA, 0)" becomes " _STA, 0" after the replacements,
                 ' and then " _STA (0)". The leading space stays in the node name, which is why the
-                ' double-click handler calls Trim.
-                strNodeName = strNodeName.Substring(0, strNodeName.IndexOf(",")) & " (" & strNodeName.Substring(strNodeName.IndexOf(",") + 1, strNodeName.Length - (strNodeName.IndexOf(",") + 1)).Trim & ")"
+                ' double-click handler calls Trim. A line without a comma keeps just the name.
+                If strNodeName.Contains(",") Then strNodeName = strNodeName.Substring(0, strNodeName.IndexOf(",")) & " (" & strNodeName.Substring(strNodeName.IndexOf(",") + 1, strNodeName.Length - (strNodeName.IndexOf(",") + 1)).Trim & ")"
                 treTextExplorer.Nodes.Item(1).Nodes.Add(strNodeName, strNodeName, 0, 0)
                 ' Starting the next search one past this hit moves on. Without it, Find would
                 ' return the same index forever.
@@ -382,7 +382,7 @@ Partial Public Class frmMain
         startindex = 0
         Do Until startindex < 0
             startindex = txtMain.Find("Scope", startindex, stringSearchOptions)
-            If startindex > 0 Then
+            If startindex >= 0 Then
                 strNodeName = txtMain.Lines(txtMain.GetLineFromCharIndex(startindex)).Trim
                 strNodeName = strNodeName.Replace("Scope", "")
                 strNodeName = strNodeName.Replace("(", "")
@@ -395,7 +395,7 @@ Partial Public Class frmMain
         startindex = 0
         Do Until startindex < 0
             startindex = txtMain.Find("Device", startindex, stringSearchOptions)
-            If startindex > 0 Then
+            If startindex >= 0 Then
                 strNodeName = txtMain.Lines(txtMain.GetLineFromCharIndex(startindex)).Trim
                 strNodeName = strNodeName.Replace("Device", "")
                 strNodeName = strNodeName.Replace("(", "")

@@ -19,24 +19,28 @@ Public Class frmSearch
             intSearchOptions = intSearchOptions + RichTextBoxFinds.WholeWord
         End If
 
+        ' Upward the search runs from the top to a hit that starts before intPos.
+        Dim intStart As Integer = intPos, intEnd As Integer = -1
         If chkSearchUp.Checked = True Then
             intSearchOptions = intSearchOptions + RichTextBoxFinds.Reverse
+            intStart = 0
+            intEnd = intPos + txtSearchString.Text.Length - 1
         End If
 
 
 
         ' Find returns -1 when nothing matches. Otherwise it selects the hit and returns its start
         ' index.
-        If frmMain.txtMain.Find(txtSearchString.Text, intPos, intSearchOptions) < 0 Then
+        If frmMain.txtMain.Find(txtSearchString.Text, intStart, intEnd, intSearchOptions) < 0 Then
             MsgBox("Keine Suchergebnisse gefunden!", MsgBoxStyle.Information, "ZENDADOR Notepad")
         Else
-            intPos = frmMain.txtMain.Find(txtSearchString.Text, intPos, intSearchOptions)
+            intPos = frmMain.txtMain.Find(txtSearchString.Text, intStart, intEnd, intSearchOptions)
             ' Mono's Find does not select the hit itself.
             frmMain.txtMain.Select(intPos, txtSearchString.Text.Length)
             frmMain.txtMain.Focus()
             ' The next search starts one past this hit's start, so the same hit is not found
-            ' again.
-            intPos = intPos + 1
+            ' again; upward it ends before this hit.
+            If chkSearchUp.Checked = False Then intPos = intPos + 1
             booIsMark = True
         End If
 
@@ -54,9 +58,10 @@ Public Class frmSearch
 
     Private Sub cmdReplace_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdReplace.Click
         If booIsMark = True Then
-            ' A found hit leaves intPos one past its start. Stepping back, e.g. from 11 to 10,
-            ' makes the replace match that hit rather than the next one.
-            intPos = intPos - 1
+            ' A found hit leaves intPos one past its start (upward, at its start). Stepping back,
+            ' e.g. from 11 to 10 (upward from 10 to 11), makes the replace match that hit rather
+            ' than the next one.
+            intPos = If(chkSearchUp.Checked, intPos + 1, intPos - 1)
             booIsMark = False
         End If
 
@@ -70,21 +75,25 @@ Public Class frmSearch
             intSearchOptions = intSearchOptions + RichTextBoxFinds.WholeWord
         End If
 
+        ' Upward the search runs from the top to a hit that starts before intPos.
+        Dim intStart As Integer = intPos, intEnd As Integer = -1
         If chkSearchUp.Checked = True Then
             intSearchOptions = intSearchOptions + RichTextBoxFinds.Reverse
+            intStart = 0
+            intEnd = intPos + txtSearchString.Text.Length - 1
         End If
 
 
 
-        If frmMain.txtMain.Find(txtSearchString.Text, intPos, intSearchOptions) < 0 Then
+        If frmMain.txtMain.Find(txtSearchString.Text, intStart, intEnd, intSearchOptions) < 0 Then
             MsgBox("Keine Suchergebnisse gefunden!", MsgBoxStyle.Information, "ZENDADOR Notepad")
         Else
-            intPos = frmMain.txtMain.Find(txtSearchString.Text, intPos, intSearchOptions)
+            intPos = frmMain.txtMain.Find(txtSearchString.Text, intStart, intEnd, intSearchOptions)
             ' Mono's Find does not select the hit itself.
             frmMain.txtMain.Select(intPos, txtSearchString.Text.Length)
             frmMain.txtMain.Focus()
             frmMain.txtMain.SelectedText = txtReplaceString.Text
-            intPos = intPos + 1
+            If chkSearchUp.Checked = False Then intPos = intPos + 1
         End If
     End Sub
 

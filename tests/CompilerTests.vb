@@ -137,6 +137,14 @@ Public Class CompilerTests
                        Assert.Equal("/tmp/rel", My.Settings.strReleaseFolder)
                        f.barCompilerOpts.PerformClick()
                        With My.Forms.frmCompilerOptionen
+                           ' A folder picked for debug output; cancelling the release folder's
+                           ' dialog afterwards keeps the release field.
+                           .dlgFolder.SelectedPath = "/tmp"
+                           Ui.Answer(Ui.Click("OK"), Ui.Click("Cancel"))
+                           .cmdOpenDebug.PerformClick()
+                           .cmdOpenRelease.PerformClick()
+                           Assert.Equal("/tmp", .txtDebug.Text)
+                           Assert.Equal("/tmp/rel", .txtRelease.Text)
                            .txtDebug.Text = "/tmp/other"
                            .cmdAbbrechen.PerformClick()
                        End With

@@ -117,6 +117,14 @@ Public Class EditTests
                        .txtReplaceString.Text = "EFGH"
                        .cmdReplace.PerformClick()
                        Assert.Equal("Name (ABC, 1) name (ABCD, 2) Name (EFGH, 3)", Text(f))
+                       .chkSearchUp.Checked = True
+                       .txtSearchString.Text = "ABC"
+                       .cmdSearch.PerformClick()
+                       Assert.Equal(20, f.txtMain.SelectionStart)
+                       .txtReplaceString.Text = "X"
+                       .cmdReplace.PerformClick()
+                       .cmdReplace.PerformClick()
+                       Assert.Equal("Name (X, 1) name (XD, 2) Name (EFGH, 3)", Text(f))
                        .barSearch.PerformClick()
                        Assert.False(.cmdReplace.Enabled)
                    End With
@@ -140,10 +148,12 @@ Public Class EditTests
                    f.cmdGotoLine.PerformClick()
                    With My.Forms.frmGotoLine
                        Assert.Equal("Zeilennummer (1 - 3):", .lblLine.Text)
-                       Ui.Answer(Ui.Click("OK"), Ui.Click("OK"))
+                       Ui.Answer(Ui.Click("OK"), Ui.Click("OK"), Ui.Click("OK"))
                        .txtLine.Text = "4"
                        .cmdGoto.PerformClick()
                        .txtLine.Text = "zwei"
+                       .cmdGoto.PerformClick()
+                       .txtLine.Text = "1.5"
                        .cmdGoto.PerformClick()
                        Assert.True(.Visible)
                        .txtLine.Text = "3"

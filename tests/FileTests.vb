@@ -89,6 +89,16 @@ Public Class FileTests
                    Assert.Equal({"\_SB"}, Texts(f.treTextExplorer.Nodes(2).Nodes))
                    AssertFileManager(f, folder)
                    Assert.False(f.booIsEdit)
+                   ' A keyword at the very start, a method without an argument count, and a file
+                   ' that another program holds open for reading only.
+                   Dim other As String = Path.Combine(folder, "first.dsl")
+                   File.WriteAllText(other, "Scope (\_PR)" & vbLf & "Method (MTH0)")
+                   Using reader As New FileStream(other, FileMode.Open, FileAccess.Read, FileShare.Read)
+                       Ui.Answer(Ui.FileName(other))
+                       f.cmdOpen.PerformClick()
+                   End Using
+                   Assert.Equal({"MTH0"}, Texts(f.treTextExplorer.Nodes(1).Nodes))
+                   Assert.Equal({"\_PR"}, Texts(f.treTextExplorer.Nodes(2).Nodes))
                End Sub)
     End Sub
 
@@ -102,6 +112,18 @@ Public Class FileTests
                    Assert.Equal(Source, f.txtMain.Text)
                    Assert.Equal({"MTH1 (1, NotSerialized)", "MTH2 (0, NotSerialized)"}, Texts(f.treTextExplorer.Nodes(1).Nodes))
                    AssertFileManager(f, folder)
+                   f.txtMain.Text = "Scope (X)"
+                   Ui.Answer(Ui.Click("Cancel"))
+                   f.barOpen.PerformClick()
+                   Assert.Equal("Scope (X)", f.txtMain.Text)
+                   Dim other As String = Path.Combine(folder, "first.dsl")
+                   File.WriteAllText(other, "Device (DEV9)" & vbLf & "Method (MTH0)")
+                   Using reader As New FileStream(other, FileMode.Open, FileAccess.Read, FileShare.Read)
+                       Ui.Answer(Ui.FileName(other))
+                       f.barOpen.PerformClick()
+                   End Using
+                   Assert.Equal({"DEV9"}, Texts(f.treTextExplorer.Nodes(0).Nodes))
+                   Assert.Equal({"MTH0"}, Texts(f.treTextExplorer.Nodes(1).Nodes))
                End Sub)
     End Sub
 
@@ -137,6 +159,11 @@ Public Class FileTests
                    Assert.True(f.barSave.Enabled)
                    Assert.Contains("neu.dsl", Texts(f.treFile.Nodes(0).Nodes))
                    Assert.Equal({"inner", "b.txt"}, Texts(f.treFile.Nodes(0).Nodes("Folder_sub").Nodes))
+                   f.txtMain.Text = "Scope (Y)"
+                   Ui.Answer(Ui.Click("Cancel"))
+                   f.cmdSaveAs.PerformClick()
+                   Assert.StartsWith("DefinitionBlock (""<Dateiname>.aml""", File.ReadAllText(target))
+                   Assert.True(f.booIsEdit)
                End Sub)
     End Sub
 
@@ -172,6 +199,18 @@ Public Class FileTests
                    Assert.True(f.IsDisposed)
                End Sub)
         Assert.Equal("Name (ABCD, One)", File.ReadAllText(target))
+        ' Yes, and then cancelling the save dialog, writes nothing over a file saved before.
+        Dim earlier As String = Path.Combine(folder, "y.dsl")
+        Ui.Run(Sub()
+                   Dim f As frmMain = Ui.StartMain()
+                   Ui.Answer(Ui.FileName(earlier))
+                   f.cmdSaveAs.PerformClick()
+                   f.cmdNew.PerformClick()
+                   f.txtMain.Text = "Name (EFGH, Two)"
+                   Ui.Answer(Ui.Click("Yes"), Ui.Click("Cancel"))
+                   f.Close()
+               End Sub)
+        Assert.StartsWith("DefinitionBlock (""<Dateiname>.aml""", File.ReadAllText(earlier))
     End Sub
 
     <Fact>

@@ -3,7 +3,11 @@ Public Class StartTests
     <Fact>
     Public Sub MainWindowStartsWithHighlightedTemplateAndTemplateMenus()
         Ui.Run(Sub()
-                   Dim f As frmMain = Ui.StartMain()
+                   Dim f As frmMain
+                   ' The keyword list is only read, so it loads where it may not be written.
+                   Using reader As New IO.FileStream(IO.Path.Combine(Application.StartupPath, "KeyWords.api"), IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
+                       f = Ui.StartMain()
+                   End Using
                    Assert.Contains(f.KeyWordlist, Function(k) k.Keyword = "DefinitionBlock")
                    Assert.StartsWith("DefinitionBlock (""<Dateiname>.aml""", f.txtMain.Text)
                    f.txtMain.Select(0, 3)

@@ -134,6 +134,10 @@ Public Class ViewTests
                        Ui.Raise(f.treTextExplorer, "OnNodeMouseDoubleClick", New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 2, 0, 0))
                        Assert.Equal(jump(2), f.txtMain.SelectedText)
                    Next
+                   f.txtMain.Text = "Method (MTH0)" & vbLf & "Device (DEV1)"
+                   f.barExplorerRefresh.PerformClick()
+                   Assert.Equal({"MTH0"}, names(1))
+                   Assert.Equal({"DEV1"}, names(0))
                End Sub)
     End Sub
 
