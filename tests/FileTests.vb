@@ -42,6 +42,19 @@ Public Class FileTests
         End With
     End Sub
 
+    ''' <summary>
+    ''' Writes first.dsl and opens it through the menu or toolbar item while another reader holds
+    ''' it open for reading only.
+    ''' </summary>
+    Private Shared Sub OpenWhileHeldForReading(ByVal folder As String, ByVal text As String, ByVal open As ToolStripItem)
+        Dim other As String = Path.Combine(folder, "first.dsl")
+        File.WriteAllText(other, text)
+        Using reader As New FileStream(other, FileMode.Open, FileAccess.Read, FileShare.Read)
+            Ui.Answer(Ui.FileName(other))
+            open.PerformClick()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub NewPutsTheTemplateBackAndResetsThePath()
         Ui.Run(Sub()
@@ -91,12 +104,7 @@ Public Class FileTests
                    Assert.False(f.booIsEdit)
                    ' A keyword at the very start, a method without an argument count, and a file
                    ' that another program holds open for reading only.
-                   Dim other As String = Path.Combine(folder, "first.dsl")
-                   File.WriteAllText(other, "Scope (\_PR)" & vbLf & "Method (MTH0)")
-                   Using reader As New FileStream(other, FileMode.Open, FileAccess.Read, FileShare.Read)
-                       Ui.Answer(Ui.FileName(other))
-                       f.cmdOpen.PerformClick()
-                   End Using
+                   OpenWhileHeldForReading(folder, "Scope (\_PR)" & vbLf & "Method (MTH0)", f.cmdOpen)
                    Assert.Equal({"MTH0"}, Texts(f.treTextExplorer.Nodes(1).Nodes))
                    Assert.Equal({"\_PR"}, Texts(f.treTextExplorer.Nodes(2).Nodes))
                End Sub)
@@ -116,12 +124,7 @@ Public Class FileTests
                    Ui.Answer(Ui.Click("Cancel"))
                    f.barOpen.PerformClick()
                    Assert.Equal("Scope (X)", f.txtMain.Text)
-                   Dim other As String = Path.Combine(folder, "first.dsl")
-                   File.WriteAllText(other, "Device (DEV9)" & vbLf & "Method (MTH0)")
-                   Using reader As New FileStream(other, FileMode.Open, FileAccess.Read, FileShare.Read)
-                       Ui.Answer(Ui.FileName(other))
-                       f.barOpen.PerformClick()
-                   End Using
+                   OpenWhileHeldForReading(folder, "Device (DEV9)" & vbLf & "Method (MTH0)", f.barOpen)
                    Assert.Equal({"DEV9"}, Texts(f.treTextExplorer.Nodes(0).Nodes))
                    Assert.Equal({"MTH0"}, Texts(f.treTextExplorer.Nodes(1).Nodes))
                End Sub)
