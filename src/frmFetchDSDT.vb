@@ -9,6 +9,8 @@ Public Class frmFetchDSDT
         Dim ProcIntelTool As New Process
 
         Me.lblState.Visible = True
+        ' Lets the status label paint before WaitForExit blocks the UI thread.
+        Application.DoEvents()
 
         'Intel DSDT Disassembler ausführen
         With ProcIntelTool
@@ -21,6 +23,7 @@ Public Class frmFetchDSDT
             .Start()
             ' Blocks until the tool exits, so the dialog closes only once the run has finished.
             .WaitForExit()
+            .Close()
 
         End With
 

@@ -469,17 +469,21 @@ Partial Public Class frmMain
                         .Nodes(0).Nodes.Add("Folder_" & strFolder.Substring(strFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFolder.Length - (strFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strFolder.Substring(strFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFolder.Length - (strFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
                     End With
 
-                    For Each strUnterFolder In Directory.GetDirectories(strFolder)
-                        With treFile
-                            .Nodes(0).Nodes(Counter).Nodes.Add("Folder_" & strUnterFolder.Substring(strUnterFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1, strUnterFolder.Length - (strUnterFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strUnterFolder.Substring(strUnterFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1, strUnterFolder.Length - (strUnterFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
-                        End With
-                    Next
+                    Try
+                        For Each strUnterFolder In Directory.GetDirectories(strFolder)
+                            With treFile
+                                .Nodes(0).Nodes(Counter).Nodes.Add("Folder_" & strUnterFolder.Substring(strUnterFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1, strUnterFolder.Length - (strUnterFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strUnterFolder.Substring(strUnterFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1, strUnterFolder.Length - (strUnterFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
+                            End With
+                        Next
 
-                    For Each strFile In Directory.GetFiles(strFolder)
-                        With treFile
-                            .Nodes(0).Nodes(Counter).Nodes.Add("File_" & strFile.Substring(strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFile.Length - (strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strFile.Substring(strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFile.Length - (strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
-                        End With
-                    Next
+                        For Each strFile In Directory.GetFiles(strFolder)
+                            With treFile
+                                .Nodes(0).Nodes(Counter).Nodes.Add("File_" & strFile.Substring(strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFile.Length - (strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strFile.Substring(strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFile.Length - (strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
+                            End With
+                        Next
+                    Catch ex As UnauthorizedAccessException
+                        ' A folder whose contents may not be read is listed without them.
+                    End Try
                     Counter = Counter + 1
                 End If
             Next

@@ -146,19 +146,23 @@ Partial Public Class frmMain
                         treFile.Nodes(0).Nodes.Add("Folder_" & d.Substring(d.LastIndexOf(Path.DirectorySeparatorChar) + 1, d.Length - (d.LastIndexOf(Path.DirectorySeparatorChar) + 1)), d.Substring(d.LastIndexOf(Path.DirectorySeparatorChar) + 1, d.Length - (d.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
 
 
-                        ' Unterordner
-                        For Each d2 As String In System.IO.Directory.GetDirectories(d)
-                            ' intDirCount is the index of the folder node just added under
-                            ' Nodes(0). This holds because every folder node is added before any
-                            ' top-level file node, and a skipped folder is skipped before both the
-                            ' add and the increment.
-                            treFile.Nodes(0).Nodes(intDirCount).Nodes.Add("Folder_" & d2.Substring(d2.LastIndexOf(Path.DirectorySeparatorChar) + 1, d2.Length - (d2.LastIndexOf(Path.DirectorySeparatorChar) + 1)), d2.Substring(d2.LastIndexOf(Path.DirectorySeparatorChar) + 1, d2.Length - (d2.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
-                        Next
+                        Try
+                            ' Unterordner
+                            For Each d2 As String In System.IO.Directory.GetDirectories(d)
+                                ' intDirCount is the index of the folder node just added under
+                                ' Nodes(0). This holds because every folder node is added before any
+                                ' top-level file node, and a skipped folder is skipped before both the
+                                ' add and the increment.
+                                treFile.Nodes(0).Nodes(intDirCount).Nodes.Add("Folder_" & d2.Substring(d2.LastIndexOf(Path.DirectorySeparatorChar) + 1, d2.Length - (d2.LastIndexOf(Path.DirectorySeparatorChar) + 1)), d2.Substring(d2.LastIndexOf(Path.DirectorySeparatorChar) + 1, d2.Length - (d2.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
+                            Next
 
-                        ' Dateien
-                        For Each d3 As String In System.IO.Directory.GetFiles(d)
-                            treFile.Nodes(0).Nodes(intDirCount).Nodes.Add("File_" & d3.Substring(d3.LastIndexOf(Path.DirectorySeparatorChar) + 1, d3.Length - (d3.LastIndexOf(Path.DirectorySeparatorChar) + 1)), d3.Substring(d3.LastIndexOf(Path.DirectorySeparatorChar) + 1, d3.Length - (d3.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
-                        Next
+                            ' Dateien
+                            For Each d3 As String In System.IO.Directory.GetFiles(d)
+                                treFile.Nodes(0).Nodes(intDirCount).Nodes.Add("File_" & d3.Substring(d3.LastIndexOf(Path.DirectorySeparatorChar) + 1, d3.Length - (d3.LastIndexOf(Path.DirectorySeparatorChar) + 1)), d3.Substring(d3.LastIndexOf(Path.DirectorySeparatorChar) + 1, d3.Length - (d3.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
+                            Next
+                        Catch ex As UnauthorizedAccessException
+                            ' A folder whose contents may not be read is listed without them.
+                        End Try
 
                         intDirCount += 1
                     Next
@@ -451,6 +455,7 @@ Partial Public Class frmMain
                 ' Blocks the UI thread until the compiler exits, so the listing is complete before
                 ' it is opened.
                 p2.WaitForExit()
+                p2.Close()
 
                 ' Asm-Liste Öffnen
                 Dim strFullFilename As String = My.Settings.strReleaseFolder & strDateiname
@@ -574,6 +579,7 @@ Partial Public Class frmMain
                 p2.StartInfo.WorkingDirectory = My.Settings.strReleaseFolder
                 p2.Start()
                 p2.WaitForExit()
+                p2.Close()
 
                 ' Liste Öffnen
                 Dim strFullFilename As String = My.Settings.strReleaseFolder & strDateiname

@@ -40,6 +40,7 @@ Partial Public Class frmMain
                 ' The message file is read only after the compiler has exited, so it is
                 ' complete when it is opened.
                 myProcess.WaitForExit()
+                myProcess.Close()
 
                 strErrorPath = My.Settings.strReleaseFolder & strScriptName
                 ' Replaces the last three characters with "txt", for example "\dsdt.dsl"
@@ -162,6 +163,7 @@ Partial Public Class frmMain
                 myProcess.StartInfo.WorkingDirectory = My.Settings.strReleaseFolder
                 myProcess.Start()
                 myProcess.WaitForExit()
+                myProcess.Close()
 
 
                 strErrorPath = My.Settings.strReleaseFolder & strScriptName
@@ -788,25 +790,29 @@ Partial Public Class frmMain
                             ' same name get different keys.
                             treFile.Nodes(0).Nodes.Add("Folder_" & strDirectoryName.Substring(strDirectoryName.LastIndexOf(Path.DirectorySeparatorChar) + 1, strDirectoryName.Length - (strDirectoryName.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strDirectoryName.Substring(strDirectoryName.LastIndexOf(Path.DirectorySeparatorChar) + 1, strDirectoryName.Length - (strDirectoryName.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
 
-                            'Sub-sub directory
-                            Dim strSubDirectories() As String = IO.Directory.GetDirectories(strDirectoryName)
-                            For index2 As Integer = 0 To strSubDirectories.Length - 1
-                                Dim strSubDirectoryName As String = strSubDirectories(index2)
-                                ' intDirectory counts only the folder nodes actually added, so
-                                ' it stays equal to the child-node index even when "System
-                                ' Volume Information" is skipped; using the loop index here
-                                ' would attach children to the wrong folder.
-                                treFile.Nodes(0).Nodes(intDirectory).Nodes.Add("Folder_" & strSubDirectoryName.Substring(strSubDirectoryName.LastIndexOf(Path.DirectorySeparatorChar) + 1, strSubDirectoryName.Length - (strSubDirectoryName.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strSubDirectoryName.Substring(strSubDirectoryName.LastIndexOf(Path.DirectorySeparatorChar) + 1, strSubDirectoryName.Length - (strSubDirectoryName.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
+                            Try
+                                'Sub-sub directory
+                                Dim strSubDirectories() As String = IO.Directory.GetDirectories(strDirectoryName)
+                                For index2 As Integer = 0 To strSubDirectories.Length - 1
+                                    Dim strSubDirectoryName As String = strSubDirectories(index2)
+                                    ' intDirectory counts only the folder nodes actually added, so
+                                    ' it stays equal to the child-node index even when "System
+                                    ' Volume Information" is skipped; using the loop index here
+                                    ' would attach children to the wrong folder.
+                                    treFile.Nodes(0).Nodes(intDirectory).Nodes.Add("Folder_" & strSubDirectoryName.Substring(strSubDirectoryName.LastIndexOf(Path.DirectorySeparatorChar) + 1, strSubDirectoryName.Length - (strSubDirectoryName.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strSubDirectoryName.Substring(strSubDirectoryName.LastIndexOf(Path.DirectorySeparatorChar) + 1, strSubDirectoryName.Length - (strSubDirectoryName.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
 
-                            Next
+                                Next
 
 
-                            'Sub directory
-                            Dim strFiles() As String = IO.Directory.GetFiles(strDirectoryName)
-                            For index3 As Integer = 0 To strFiles.Length - 1
-                                Dim strFileName As String = strFiles(index3)
-                                treFile.Nodes(0).Nodes(intDirectory).Nodes.Add("File_" & strFileName.Substring(strFileName.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFileName.Length - (strFileName.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strFileName.Substring(strFileName.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFileName.Length - (strFileName.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
-                            Next
+                                'Sub directory
+                                Dim strFiles() As String = IO.Directory.GetFiles(strDirectoryName)
+                                For index3 As Integer = 0 To strFiles.Length - 1
+                                    Dim strFileName As String = strFiles(index3)
+                                    treFile.Nodes(0).Nodes(intDirectory).Nodes.Add("File_" & strFileName.Substring(strFileName.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFileName.Length - (strFileName.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strFileName.Substring(strFileName.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFileName.Length - (strFileName.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
+                                Next
+                            Catch ex As UnauthorizedAccessException
+                                ' A folder whose contents may not be read is listed without them.
+                            End Try
 
 
                             intDirectory += 1

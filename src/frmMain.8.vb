@@ -149,9 +149,8 @@ Partial Public Class frmMain
                 intLineEnd += txtMain.Lines(txtMain.GetLineFromCharIndex(txtMain.SelectionStart + txtMain.SelectionLength - 1)).Length 'Wenn er nur die Zeile markiert wird das letze Zeichen nicht selektiert allso muss es auf die gesamte länge erweitert werden
                 If intLineStart = intLineEnd + 1 Or intLineStUP = intLineEnUP Then
                     txtMain.Select(intSelectionStart, txtMain.Lines(intLineStUP).Length - (intSelectionStart - intLineStart)) 'Maximalzeile der Markierung ist die länge der markierung...
-                    ' Fewer than 4 selected characters make Substring throw. The empty Catch then
-                    ' ends the method with the text unchanged.
-                    If txtMain.SelectedText.Substring(0, 4) = Space(4) Then
+                    ' Fewer than 4 characters after the caret go to the test of the 4 before it.
+                    If txtMain.SelectedText.StartsWith(Space(4)) Then
                         txtMain.SelectedRtf = HighlightWholeText(txtMain.SelectedText.Substring(4, txtMain.SelectedText.Length - 4))
                         txtMain.SelectionLength = 0
                         txtMain.SelectionStart = intSelectionStart
@@ -160,9 +159,9 @@ Partial Public Class frmMain
                         ' Keeps the start index from going below 0 when the caret is in the first
                         ' 4 characters of the text.
                         If intSelectionStart - 4 >= 0 Then
-                            ' Moves the selection back 4 characters to test whether the 4
-                            ' characters before the caret are spaces.
-                            txtMain.Select(intSelectionStart - 4, txtMain.Lines(intLineStUP).Length - (intSelectionStart - intLineStart))
+                            ' Moves the selection back 4 characters, and takes at least 4, to
+                            ' test whether the 4 characters before the caret are spaces.
+                            txtMain.Select(intSelectionStart - 4, Math.Max(txtMain.Lines(intLineStUP).Length - (intSelectionStart - intLineStart), 4))
                             If txtMain.SelectedText.Substring(0, 4) = Space(4) Then
                                 txtMain.SelectedRtf = HighlightWholeText(txtMain.SelectedText.Substring(4, txtMain.SelectedText.Length - 4))
                                 txtMain.SelectionLength = 0
@@ -440,7 +439,7 @@ Partial Public Class frmMain
         If txtMain.Text <> Nothing Then
             ' The +1 skips a match at the caret. Find selects each hit, so repeated clicks step
             ' forward.
-            If txtMain.Find("Method", txtMain.SelectionStart + 1, WholeWord) < 0 Then
+            If txtMain.Find("Method", Math.Min(txtMain.SelectionStart + 1, txtMain.TextLength), WholeWord) < 0 Then
                 MsgBox("Es wurde keine Methode gefunden!", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "ZENDADOR Notepad")
             Else
                 txtMain.Select(txtMain.Find("Method", txtMain.SelectionStart + 1, WholeWord), 6)
@@ -467,7 +466,7 @@ Partial Public Class frmMain
     '//explorer-next-device
     Private Sub cmdNextDevice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNextDevice.Click
         If txtMain.Text <> Nothing Then
-            If txtMain.Find("Device", txtMain.SelectionStart + 1, WholeWord) < 0 Then
+            If txtMain.Find("Device", Math.Min(txtMain.SelectionStart + 1, txtMain.TextLength), WholeWord) < 0 Then
                 MsgBox("Es wurde kein Device gefunden!", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "ZENDADOR Notepad")
             Else
                 txtMain.Select(txtMain.Find("Device", txtMain.SelectionStart + 1, WholeWord), 6)
@@ -479,7 +478,7 @@ Partial Public Class frmMain
     '//explorer-next-scope
     Private Sub cmdNextScope_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNextScope.Click
         If txtMain.Text <> Nothing Then
-            If txtMain.Find("Scope", txtMain.SelectionStart + 1, WholeWord) < 0 Then
+            If txtMain.Find("Scope", Math.Min(txtMain.SelectionStart + 1, txtMain.TextLength), WholeWord) < 0 Then
                 MsgBox("Es wurde kein Scope gefunden!", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "ZENDADOR Notepad")
             Else
                 txtMain.Select(txtMain.Find("Scope", txtMain.SelectionStart + 1, WholeWord), 5)
@@ -534,9 +533,9 @@ Partial Public Class frmMain
     '//plugin_Click
     Private Sub PlugIn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         With New Process
-            ' Example: path "C:\a\b.zendador" with booIsEdit True gives the arguments "C:\a\b.zendador
-            ' -True".
-            .StartInfo.Arguments = strCurrentPath & " -" & booIsEdit
+            ' Example: path "C:\a\b.zendador" with booIsEdit True gives the arguments
+            ' ""C:\a\b.zendador" -True". The quotes keep a path with spaces one argument.
+            .StartInfo.Arguments = Chr(34) & strCurrentPath & Chr(34) & " -" & booIsEdit
             ' For a ToolStripMenuItem sender, ToString returns its Text, which must equal the exe
             ' name in PlugIns without ".exe".
             .StartInfo.FileName = Application.StartupPath & "\PlugIns\" & sender.ToString & ".exe"
@@ -596,14 +595,18 @@ Partial Public Class frmMain
                 ' The "Folder_" and "File_" key prefixes keep a folder and a file with the same
                 ' name apart. Image 3 marks folders, 4 marks files.
                 e.Node.Nodes.Add("Folder_" & Packet.Substring(Packet.LastIndexOf(Path.DirectorySeparatorChar) + 1, Packet.Length - (Packet.LastIndexOf(Path.DirectorySeparatorChar) + 1)), Packet.Substring(Packet.LastIndexOf(Path.DirectorySeparatorChar) + 1, Packet.Length - (Packet.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
-                For Each subPacket As String In Directory.GetDirectories(Packet)
-                    ' intCount indexes the folder node just added. This holds because Clear ran
-                    ' first and every folder is added before any file.
-                    e.Node.Nodes(intCount).Nodes.Add("Folder_" & subPacket.Substring(subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subPacket.Length - (subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), subPacket.Substring(subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subPacket.Length - (subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
-                Next
-                For Each subsubPacket As String In Directory.GetFiles(Packet)
-                    e.Node.Nodes(intCount).Nodes.Add("File_" & subsubPacket.Substring(subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subsubPacket.Length - (subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), subsubPacket.Substring(subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subsubPacket.Length - (subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
-                Next
+                Try
+                    For Each subPacket As String In Directory.GetDirectories(Packet)
+                        ' intCount indexes the folder node just added. This holds because Clear ran
+                        ' first and every folder is added before any file.
+                        e.Node.Nodes(intCount).Nodes.Add("Folder_" & subPacket.Substring(subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subPacket.Length - (subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), subPacket.Substring(subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subPacket.Length - (subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
+                    Next
+                    For Each subsubPacket As String In Directory.GetFiles(Packet)
+                        e.Node.Nodes(intCount).Nodes.Add("File_" & subsubPacket.Substring(subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subsubPacket.Length - (subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), subsubPacket.Substring(subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subsubPacket.Length - (subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
+                    Next
+                Catch ex As UnauthorizedAccessException
+                    ' A folder whose contents may not be read is listed without them.
+                End Try
                 intCount += 1
             Next
             For Each File As String In Directory.GetFiles(e.Node.FullPath)
@@ -630,12 +633,16 @@ Partial Public Class frmMain
                 ' refresh.
                 If Packet.EndsWith("System Volume Information") = False Then
                     treFile.Nodes(0).Nodes.Add("Folder_" & Packet.Substring(Packet.LastIndexOf(Path.DirectorySeparatorChar) + 1, Packet.Length - (Packet.LastIndexOf(Path.DirectorySeparatorChar) + 1)), Packet.Substring(Packet.LastIndexOf(Path.DirectorySeparatorChar) + 1, Packet.Length - (Packet.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
-                    For Each subPacket As String In Directory.GetDirectories(Packet)
-                        treFile.Nodes(0).Nodes(intCount).Nodes.Add("Folder_" & subPacket.Substring(subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subPacket.Length - (subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), subPacket.Substring(subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subPacket.Length - (subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
-                    Next
-                    For Each subsubPacket As String In Directory.GetFiles(Packet)
-                        treFile.Nodes(0).Nodes(intCount).Nodes.Add("File_" & subsubPacket.Substring(subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subsubPacket.Length - (subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), subsubPacket.Substring(subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subsubPacket.Length - (subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
-                    Next
+                    Try
+                        For Each subPacket As String In Directory.GetDirectories(Packet)
+                            treFile.Nodes(0).Nodes(intCount).Nodes.Add("Folder_" & subPacket.Substring(subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subPacket.Length - (subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), subPacket.Substring(subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subPacket.Length - (subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
+                        Next
+                        For Each subsubPacket As String In Directory.GetFiles(Packet)
+                            treFile.Nodes(0).Nodes(intCount).Nodes.Add("File_" & subsubPacket.Substring(subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subsubPacket.Length - (subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), subsubPacket.Substring(subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subsubPacket.Length - (subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
+                        Next
+                    Catch ex As UnauthorizedAccessException
+                        ' A folder whose contents may not be read is listed without them.
+                    End Try
                     ' Counts only added folders, so it stays equal to the next folder node's index
                     ' even when a folder is skipped.
                     intCount += 1

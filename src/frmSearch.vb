@@ -20,7 +20,7 @@ Public Class frmSearch
         End If
 
         ' Upward the search runs from the top to a hit that starts before intPos.
-        Dim intStart As Integer = intPos, intEnd As Integer = -1
+        Dim intStart As Integer = Math.Min(intPos, frmMain.txtMain.TextLength), intEnd As Integer = -1
         If chkSearchUp.Checked = True Then
             intSearchOptions = intSearchOptions + RichTextBoxFinds.Reverse
             intStart = 0
@@ -76,7 +76,7 @@ Public Class frmSearch
         End If
 
         ' Upward the search runs from the top to a hit that starts before intPos.
-        Dim intStart As Integer = intPos, intEnd As Integer = -1
+        Dim intStart As Integer = Math.Min(intPos, frmMain.txtMain.TextLength), intEnd As Integer = -1
         If chkSearchUp.Checked = True Then
             intSearchOptions = intSearchOptions + RichTextBoxFinds.Reverse
             intStart = 0

@@ -94,7 +94,7 @@ Module mdlHighlighting
                                              & "\cf4 " _
                                              & HighlightWholeText.Substring(Kommentar1_Start, Kommentar1_Stopp - Kommentar1_Start). _
                                              Replace(RTF_First & "\cf2 ", "").Replace(RTF_First & "\cf3 ", ""). _
-                                             Replace(RTF_First & "\cf5 ", ""). _
+                                             Replace(RTF_First & "\cf5 ", "").Replace(RTF_First & "\cf1 ", ""). _
                                              Replace(RTF_First, "") & _
                                              RTF_First _
                                              & HighlightWholeText.Substring(Kommentar1_Stopp, HighlightWholeText.Length - Kommentar1_Stopp)
@@ -123,7 +123,7 @@ Module mdlHighlighting
                                              & HighlightWholeText.Substring(Kommentar2_Start, Kommentar2_Stopp - (Kommentar2_Start - 2)). _
                                              Replace(RTF_First & "\cf2 ", ""). _
                                              Replace(RTF_First & "\cf3 ", ""). _
-                                             Replace(RTF_First & "\cf5 ", ""). _
+                                             Replace(RTF_First & "\cf5 ", "").Replace(RTF_First & "\cf1 ", ""). _
                                              Replace(RTF_First, "") & _
                                              RTF_First _
                                              & HighlightWholeText.Substring(Kommentar2_Stopp + 2, HighlightWholeText.Length - (Kommentar2_Stopp + 2))

@@ -28,11 +28,11 @@ Public Class ExtrasTests
         Try
             Ui.Run(Sub()
                        Dim f As frmMain = Ui.StartMain()
-                       f.strCurrentPath = "/tmp/x.dsl"
+                       f.strCurrentPath = "/tmp/mein ordner/x.dsl"
                        f.booIsEdit = True
                        MenuItem(f.cmdPlugIns, "Werkzeug").PerformClick()
                    End Sub)
-            Assert.Equal("/tmp/x.dsl -True" & vbLf, Ui.WaitForFile(Path.Combine(folder, "out.txt")))
+            Assert.Equal("/tmp/mein ordner/x.dsl|-True" & vbLf, Ui.WaitForFile(Path.Combine(folder, "out.txt")))
         Finally
             RemovePlugIns("Werkzeug.exe")
         End Try
@@ -135,7 +135,7 @@ Public Class ExtrasTests
                        .txtPath.Text = program & " erst %f"
                        .cmdDoCommand.PerformClick()
                    End With
-                   Assert.Equal("erst " & Path.Combine(folder, "doc.dsl") & vbLf, Ui.WaitForFile(Path.Combine(folder, "out.txt")))
+                   Assert.Equal("erst|" & Path.Combine(folder, "doc.dsl") & vbLf, Ui.WaitForFile(Path.Combine(folder, "out.txt")))
                    File.Delete(Path.Combine(folder, "out.txt"))
                    OpenExtras(f)
                    f.cmdLastDosCommand.PerformClick()

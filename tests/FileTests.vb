@@ -238,6 +238,15 @@ Public Class FileTests
                    f.treFile.Nodes(0).Expand()
                    f.treFile.Nodes(0).Nodes("Folder_sub").Expand()
                    Assert.Equal({"deep.txt"}, Texts(f.treFile.Nodes(0).Nodes("Folder_sub").Nodes("Folder_inner").Nodes))
+                   ' Even root may not list some folders of /proc/1, such as fdinfo: they are
+                   ' shown without their contents.
+                   f.strCurrentPath = "/proc/1/status"
+                   f.barFileManagerRefresh.PerformClick()
+                   Assert.Contains("status", Texts(f.treFile.Nodes(0).Nodes))
+                   f.treFile.Nodes(0).Expand()
+                   f.treFile.Nodes(0).Nodes("Folder_task").Expand()
+                   f.treFile.Nodes(0).Nodes("Folder_task").Nodes("Folder_1").Expand()
+                   Assert.Contains("fdinfo", Texts(f.treFile.Nodes(0).Nodes("Folder_task").Nodes("Folder_1").Nodes))
                End Sub)
     End Sub
 

@@ -1,6 +1,9 @@
 Imports System.Collections.Concurrent
 Imports System.Threading
 
+' Tests that change a file beside the program (KeepFile) must not run beside others that read it.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Runs every test's body on one thread, the tests' UI thread, as the program runs on its own.
 ''' After each body the open forms are closed, so the next body gets fresh default instances
@@ -129,9 +132,9 @@ Module Ui
         target.GetType().GetMethod(onMethod, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
     End Sub
 
-    ''' <summary>Writes a small program (a shell script with its run bit) that appends its arguments to a file.</summary>
+    ''' <summary>Writes a small program (a shell script with its run bit) that appends its arguments, joined by "|", to a file.</summary>
     Public Sub WriteProgram(ByVal path As String, ByVal output As String)
-        IO.File.WriteAllText(path, "#!/bin/sh" & vbLf & "echo ""$@"" >> '" & output & "'" & vbLf)
+        IO.File.WriteAllText(path, "#!/bin/sh" & vbLf & "IFS='|'; echo ""$*"" >> '" & output & "'" & vbLf)
         Process.Start("chmod", "+x """ & path & """").WaitForExit()
     End Sub
 
