@@ -533,8 +533,8 @@ Partial Public Class frmMain
     '//plugin_Click
     Private Sub PlugIn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         With New Process
-            ' Example: path "C:\a\b.zendador" with booIsEdit True gives the arguments
-            ' ""C:\a\b.zendador" -True". The quotes keep a path with spaces one argument.
+            ' Example: path C:\a\b.zendador with booIsEdit True gives the arguments
+            ' "C:\a\b.zendador" -True, quotes included, so a path with spaces stays one argument.
             .StartInfo.Arguments = Chr(34) & strCurrentPath & Chr(34) & " -" & booIsEdit
             ' For a ToolStripMenuItem sender, ToString returns its Text, which must equal the exe
             ' name in PlugIns without ".exe".
