@@ -23,8 +23,8 @@ Partial Class frmMain
     Friend WithEvents cmdTabRight As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents cmdTabLeft As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator23 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents cmdCommentIn As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents cmdCommentOut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdCommentIn As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents cmdPlugIns As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents barDeleteDebugFolder As System.Windows.Forms.ToolStripButton
@@ -48,9 +48,9 @@ Partial Class frmMain
     Friend WithEvents ToolStripSeparator29 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents cmdNavigation As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents cmdNextMethod As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents cmdPreviewMethode As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdPreviousMethod As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator28 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents cmdNextDevice As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents cmdPreviewDevice As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdPreviousDevice As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator30 As System.Windows.Forms.ToolStripSeparator
 End Class

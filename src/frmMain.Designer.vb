@@ -79,8 +79,8 @@ Partial Class frmMain
         Me.cmdTabRight = New System.Windows.Forms.ToolStripMenuItem
         Me.cmdTabLeft = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator23 = New System.Windows.Forms.ToolStripSeparator
-        Me.cmdCommentIn = New System.Windows.Forms.ToolStripMenuItem
         Me.cmdCommentOut = New System.Windows.Forms.ToolStripMenuItem
+        Me.cmdCommentIn = New System.Windows.Forms.ToolStripMenuItem
         Me.cmdSourceCodeTemplates = New System.Windows.Forms.ToolStripMenuItem
         Me.cmdEditSourceCodeTemplates = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator35 = New System.Windows.Forms.ToolStripSeparator
@@ -92,13 +92,13 @@ Partial Class frmMain
         Me.ToolStripSeparator26 = New System.Windows.Forms.ToolStripSeparator
         Me.cmdNavigation = New System.Windows.Forms.ToolStripMenuItem
         Me.cmdNextDevice = New System.Windows.Forms.ToolStripMenuItem
-        Me.cmdPreviewDevice = New System.Windows.Forms.ToolStripMenuItem
+        Me.cmdPreviousDevice = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator28 = New System.Windows.Forms.ToolStripSeparator
         Me.cmdNextMethod = New System.Windows.Forms.ToolStripMenuItem
-        Me.cmdPreviewMethode = New System.Windows.Forms.ToolStripMenuItem
+        Me.cmdPreviousMethod = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator30 = New System.Windows.Forms.ToolStripSeparator
         Me.cmdNextScope = New System.Windows.Forms.ToolStripMenuItem
-        Me.cmdPreviewScope = New System.Windows.Forms.ToolStripMenuItem
+        Me.cmdPreviousScope = New System.Windows.Forms.ToolStripMenuItem
         Me.cmdCompiler = New System.Windows.Forms.ToolStripMenuItem
         Me.cmdDebuggen = New System.Windows.Forms.ToolStripMenuItem
         Me.cmdRelease = New System.Windows.Forms.ToolStripMenuItem
@@ -191,7 +191,7 @@ Partial Class frmMain
         Me.conConvertNumber = New System.Windows.Forms.ToolStripMenuItem
         Me.cenToDoComment = New System.Windows.Forms.ToolStripMenuItem
         Me.imgMain = New System.Windows.Forms.ImageList(Me.components)
-        Me.dlgFile = New System.Windows.Forms.SaveFileDialog
+        Me.dlgFileSave = New System.Windows.Forms.SaveFileDialog
         Me.dlgFileOpen = New System.Windows.Forms.OpenFileDialog
         Me.timToolCheck = New System.Windows.Forms.Timer(Me.components)
         Me.notSysbar = New System.Windows.Forms.NotifyIcon(Me.components)
@@ -221,7 +221,7 @@ Partial Class frmMain
         Me.ColumnHeader1 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
         Me.ColumnHeader2 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
         Me.ColumnHeader3 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
-        Me.cmdCloseMistakeList = New System.Windows.Forms.TabPage
+        Me.tabCloseMistakeList = New System.Windows.Forms.TabPage
         Me.tipIDE = New System.Windows.Forms.ToolTip(Me.components)
         Me.lstIDE = New System.Windows.Forms.ListView
         Me.colKeywords = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
@@ -693,7 +693,7 @@ Partial Class frmMain
         '
         'cmdAusschnitt
         '
-        Me.cmdAusschnitt.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.cmdTabRight, Me.cmdTabLeft, Me.ToolStripSeparator23, Me.cmdCommentIn, Me.cmdCommentOut})
+        Me.cmdAusschnitt.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.cmdTabRight, Me.cmdTabLeft, Me.ToolStripSeparator23, Me.cmdCommentOut, Me.cmdCommentIn})
         Me.cmdAusschnitt.Name = "cmdAusschnitt"
         Me.cmdAusschnitt.Size = New System.Drawing.Size(192, 22)
         Me.cmdAusschnitt.Text = "Codeabschnitt"
@@ -723,25 +723,25 @@ Partial Class frmMain
         Me.ToolStripSeparator23.Name = "ToolStripSeparator23"
         Me.ToolStripSeparator23.Size = New System.Drawing.Size(334, 6)
         '
-        'cmdCommentIn
-        '
-        Me.cmdCommentIn.Image = CType(resources.GetObject("cmdCommentIn.Image"), System.Drawing.Image)
-        Me.cmdCommentIn.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.cmdCommentIn.Name = "cmdCommentIn"
-        Me.cmdCommentIn.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
-                    Or System.Windows.Forms.Keys.D), System.Windows.Forms.Keys)
-        Me.cmdCommentIn.Size = New System.Drawing.Size(337, 22)
-        Me.cmdCommentIn.Text = "Auswahl auskommentieren"
-        '
         'cmdCommentOut
         '
         Me.cmdCommentOut.Image = CType(resources.GetObject("cmdCommentOut.Image"), System.Drawing.Image)
         Me.cmdCommentOut.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.cmdCommentOut.Name = "cmdCommentOut"
         Me.cmdCommentOut.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
-                    Or System.Windows.Forms.Keys.T), System.Windows.Forms.Keys)
+                    Or System.Windows.Forms.Keys.D), System.Windows.Forms.Keys)
         Me.cmdCommentOut.Size = New System.Drawing.Size(337, 22)
-        Me.cmdCommentOut.Text = "Auskommentierung rückgängig"
+        Me.cmdCommentOut.Text = "Auswahl auskommentieren"
+        '
+        'cmdCommentIn
+        '
+        Me.cmdCommentIn.Image = CType(resources.GetObject("cmdCommentIn.Image"), System.Drawing.Image)
+        Me.cmdCommentIn.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.cmdCommentIn.Name = "cmdCommentIn"
+        Me.cmdCommentIn.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
+                    Or System.Windows.Forms.Keys.T), System.Windows.Forms.Keys)
+        Me.cmdCommentIn.Size = New System.Drawing.Size(337, 22)
+        Me.cmdCommentIn.Text = "Auskommentierung rückgängig"
         '
         'cmdSourceCodeTemplates
         '
@@ -803,7 +803,7 @@ Partial Class frmMain
         '
         'cmdNavigation
         '
-        Me.cmdNavigation.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.cmdNextDevice, Me.cmdPreviewDevice, Me.ToolStripSeparator28, Me.cmdNextMethod, Me.cmdPreviewMethode, Me.ToolStripSeparator30, Me.cmdNextScope, Me.cmdPreviewScope})
+        Me.cmdNavigation.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.cmdNextDevice, Me.cmdPreviousDevice, Me.ToolStripSeparator28, Me.cmdNextMethod, Me.cmdPreviousMethod, Me.ToolStripSeparator30, Me.cmdNextScope, Me.cmdPreviousScope})
         Me.cmdNavigation.Image = CType(resources.GetObject("cmdNavigation.Image"), System.Drawing.Image)
         Me.cmdNavigation.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.cmdNavigation.Name = "cmdNavigation"
@@ -816,11 +816,11 @@ Partial Class frmMain
         Me.cmdNextDevice.Size = New System.Drawing.Size(165, 22)
         Me.cmdNextDevice.Text = "Nächstes Device"
         '
-        'cmdPreviewDevice
+        'cmdPreviousDevice
         '
-        Me.cmdPreviewDevice.Name = "cmdPreviewDevice"
-        Me.cmdPreviewDevice.Size = New System.Drawing.Size(165, 22)
-        Me.cmdPreviewDevice.Text = "Vorheriges Device"
+        Me.cmdPreviousDevice.Name = "cmdPreviousDevice"
+        Me.cmdPreviousDevice.Size = New System.Drawing.Size(165, 22)
+        Me.cmdPreviousDevice.Text = "Vorheriges Device"
         '
         'ToolStripSeparator28
         '
@@ -833,11 +833,11 @@ Partial Class frmMain
         Me.cmdNextMethod.Size = New System.Drawing.Size(165, 22)
         Me.cmdNextMethod.Text = "Nächste Methode"
         '
-        'cmdPreviewMethode
+        'cmdPreviousMethod
         '
-        Me.cmdPreviewMethode.Name = "cmdPreviewMethode"
-        Me.cmdPreviewMethode.Size = New System.Drawing.Size(165, 22)
-        Me.cmdPreviewMethode.Text = "Vorherige Methode"
+        Me.cmdPreviousMethod.Name = "cmdPreviousMethod"
+        Me.cmdPreviousMethod.Size = New System.Drawing.Size(165, 22)
+        Me.cmdPreviousMethod.Text = "Vorherige Methode"
         '
         'ToolStripSeparator30
         '
@@ -850,11 +850,11 @@ Partial Class frmMain
         Me.cmdNextScope.Size = New System.Drawing.Size(165, 22)
         Me.cmdNextScope.Text = "Nächster Scope"
         '
-        'cmdPreviewScope
+        'cmdPreviousScope
         '
-        Me.cmdPreviewScope.Name = "cmdPreviewScope"
-        Me.cmdPreviewScope.Size = New System.Drawing.Size(165, 22)
-        Me.cmdPreviewScope.Text = "Vorheriger Scope"
+        Me.cmdPreviousScope.Name = "cmdPreviousScope"
+        Me.cmdPreviousScope.Size = New System.Drawing.Size(165, 22)
+        Me.cmdPreviousScope.Text = "Vorheriger Scope"
         '
         'cmdCompiler
         '
@@ -1527,9 +1527,9 @@ Partial Class frmMain
         Me.imgMain.Images.SetKeyName(12, "Datatyp.bmp")
         Me.imgMain.Images.SetKeyName(13, "Reserved.bmp")
         '
-        'dlgFile
+        'dlgFileSave
         '
-        Me.dlgFile.Filter = "ZENDADOR Quellcodedatei (*.dsl)|*.dsl"
+        Me.dlgFileSave.Filter = "ZENDADOR Quellcodedatei (*.dsl)|*.dsl"
         '
         'dlgFileOpen
         '
@@ -1709,7 +1709,7 @@ Partial Class frmMain
         Me.tabMistakeList.Appearance = System.Windows.Forms.TabAppearance.FlatButtons
         Me.tabMistakeList.Controls.Add(Me.tabErrors)
         Me.tabMistakeList.Controls.Add(Me.tabWarnings)
-        Me.tabMistakeList.Controls.Add(Me.cmdCloseMistakeList)
+        Me.tabMistakeList.Controls.Add(Me.tabCloseMistakeList)
         Me.tabMistakeList.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.tabMistakeList.ImageList = Me.imgMain
         Me.tabMistakeList.Location = New System.Drawing.Point(221, 312)
@@ -1803,15 +1803,15 @@ Partial Class frmMain
         Me.ColumnHeader3.Text = "Beschreibung"
         Me.ColumnHeader3.Width = 434
         '
-        'cmdCloseMistakeList
+        'tabCloseMistakeList
         '
-        Me.cmdCloseMistakeList.Location = New System.Drawing.Point(4, 26)
-        Me.cmdCloseMistakeList.Name = "cmdCloseMistakeList"
-        Me.cmdCloseMistakeList.Padding = New System.Windows.Forms.Padding(3)
-        Me.cmdCloseMistakeList.Size = New System.Drawing.Size(580, 136)
-        Me.cmdCloseMistakeList.TabIndex = 2
-        Me.cmdCloseMistakeList.Text = "Fehlerkonsole schließen"
-        Me.cmdCloseMistakeList.UseVisualStyleBackColor = True
+        Me.tabCloseMistakeList.Location = New System.Drawing.Point(4, 26)
+        Me.tabCloseMistakeList.Name = "tabCloseMistakeList"
+        Me.tabCloseMistakeList.Padding = New System.Windows.Forms.Padding(3)
+        Me.tabCloseMistakeList.Size = New System.Drawing.Size(580, 136)
+        Me.tabCloseMistakeList.TabIndex = 2
+        Me.tabCloseMistakeList.Text = "Fehlerkonsole schließen"
+        Me.tabCloseMistakeList.UseVisualStyleBackColor = True
         '
         'lstIDE
         '

@@ -450,7 +450,7 @@ Partial Public Class frmMain
     End Sub
 
     '//explorer-preview-method
-    Private Sub cmdPreviewMethode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPreviewMethode.Click
+    Private Sub cmdPreviousMethod_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPreviousMethod.Click
         If txtMain.Text <> Nothing Then
             ' Searches backwards from 0 up to the caret, which selects the nearest match before
             ' it.
@@ -489,7 +489,7 @@ Partial Public Class frmMain
     End Sub
 
     '//explorer-preview-device
-    Private Sub cmdPreviewDevice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPreviewDevice.Click
+    Private Sub cmdPreviousDevice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPreviousDevice.Click
         If txtMain.Text <> Nothing Then
             If txtMain.Find("Device", 0, txtMain.SelectionStart, RichTextBoxFinds.Reverse) < 0 Then
                 MsgBox("Es wurde kein Device gefunden!", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "ZENDADOR Notepad")
@@ -501,7 +501,7 @@ Partial Public Class frmMain
         End If
     End Sub
     '//explorer-preview-scope
-    Private Sub cmdPreviewScope_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPreviewScope.Click
+    Private Sub cmdPreviousScope_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPreviousScope.Click
         If txtMain.Text <> Nothing Then
             If txtMain.Find("Scope", 0, txtMain.SelectionStart, RichTextBoxFinds.Reverse) < 0 Then
                 MsgBox("Es wurde kein Scope gefunden!", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "ZENDADOR Notepad")

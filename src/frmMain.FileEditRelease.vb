@@ -348,10 +348,10 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmdBackUp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdBackUp.Click
-        With dlgFile
+        With dlgFileSave
             .Title = "Sicherheitskopie speichern unter"
             If .ShowDialog() = DialogResult.OK AndAlso .FileName <> Nothing Then
-                ' dlgFile is shared with the export handlers and only the title is set here, so
+                ' dlgFileSave is shared with the export handlers and only the title is set here, so
                 ' the filter left by the last export stays in effect.
                 txtMain.SaveFile(.FileName, RichTextBoxStreamType.PlainText)
             End If
@@ -359,7 +359,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmdExportText_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdExportText.Click
-        With dlgFile
+        With dlgFileSave
             .Title = "Exportieren zu"
             .Filter = "Textdatei (*.txt)|*.txt"
             If .ShowDialog() = DialogResult.OK AndAlso .FileName <> Nothing Then
@@ -374,7 +374,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmdExportRTF_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdExportRTF.Click
-        With dlgFile
+        With dlgFileSave
             .Title = "Exportieren zu"
             .Filter = "RTF Dokument (*.rtf)|*.rtf"
             If .ShowDialog() = DialogResult.OK AndAlso .FileName <> Nothing Then

@@ -80,7 +80,7 @@ Partial Public Class frmMain
                     booIsEdit = False
                 Else
                     ' There is no path yet, so the file dialog picks one before saving.
-                    With dlgFile
+                    With dlgFileSave
                         If .ShowDialog() = DialogResult.OK AndAlso .FileName <> Nothing Then
                             txtMain.SaveFile(.FileName, PlainText)
                             strCurrentPath = .FileName
@@ -429,7 +429,7 @@ Partial Public Class frmMain
 
     Private Sub cmdSaveAs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveAs.Click
         Dim strFolder As String
-        With dlgFile
+        With dlgFileSave
             If .ShowDialog() = DialogResult.OK AndAlso .FileName <> Nothing Then
                 txtMain.SaveFile(.FileName, PlainText)
                 strCurrentPath = .FileName

@@ -698,11 +698,11 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub cmdCommentIn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCommentIn.Click
+    Private Sub cmdCommentOut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCommentOut.Click
         CommentOut()
     End Sub
 
-    Private Sub cmdCommentOut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCommentOut.Click
+    Private Sub cmdCommentIn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCommentIn.Click
         CommentIn()
     End Sub
     Private Sub barCompilerOpts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles barCompilerOpts.Click

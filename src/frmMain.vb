@@ -60,11 +60,7 @@ Partial Public Class frmMain
     Friend WithEvents barOpen As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
-    ''' <summary>
-    ''' This field holds a SaveFileDialog despite its general name. Opening files goes through
-    ''' dlgFileOpen, which is an OpenFileDialog.
-    ''' </summary>
-    Friend WithEvents dlgFile As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents dlgFileSave As System.Windows.Forms.SaveFileDialog
     Friend WithEvents cmdSave As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents cmdOpen As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents dlgFileOpen As System.Windows.Forms.OpenFileDialog
@@ -78,7 +74,7 @@ Partial Public Class frmMain
     Friend WithEvents timToolCheck As System.Windows.Forms.Timer
     Friend WithEvents cmdExtras As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents cmdNextScope As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents cmdPreviewScope As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdPreviousScope As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents cmdShowSidebar As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents cmdFileHeader As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents cmdAddPlugIn As System.Windows.Forms.ToolStripMenuItem
@@ -131,11 +127,7 @@ Partial Public Class frmMain
     Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
-    ''' <summary>
-    ''' Despite the cmd prefix, this is a TabPage inside a tab control, not a menu item. Reaching it
-    ''' is a tab selection, not a menu click.
-    ''' </summary>
-    Friend WithEvents cmdCloseMistakeList As System.Windows.Forms.TabPage
+    Friend WithEvents tabCloseMistakeList As System.Windows.Forms.TabPage
     Friend WithEvents tipIDE As System.Windows.Forms.ToolTip
     Friend WithEvents lstIDE As System.Windows.Forms.ListView
     Friend WithEvents colKeywords As System.Windows.Forms.ColumnHeader

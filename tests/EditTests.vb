@@ -233,10 +233,10 @@ Public Class EditTests
 
     <Fact>
     Public Sub CommentOutAndInByMenuAndToolbar()
-        ' The menu's cmdCommentIn reads "Auswahl auskommentieren", cmdCommentOut takes it back.
+        ' The menu's cmdCommentOut reads "Auswahl auskommentieren", cmdCommentIn takes it back.
         Ui.Run(Sub()
                    Dim f As frmMain = Ui.StartMain()
-                   For Each comment As ToolStripItem() In {New ToolStripItem() {f.cmdCommentIn, f.cmdCommentOut}, New ToolStripItem() {f.barCommentOut, f.barCommentIn}}
+                   For Each comment As ToolStripItem() In {New ToolStripItem() {f.cmdCommentOut, f.cmdCommentIn}, New ToolStripItem() {f.barCommentOut, f.barCommentIn}}
                        f.txtMain.Text = "{" & vbLf & "Name (A, 1)"
                        f.txtMain.Select(2, 0)
                        comment(0).PerformClick()

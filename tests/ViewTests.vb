@@ -147,13 +147,13 @@ Public Class ViewTests
                    Dim f As frmMain = Ui.StartMain()
                    f.txtMain.Text = "Scope (A) {" & vbLf & " Device (D1) {}" & vbLf & " Method (M1) {}" & vbLf & " Scope (B) {}" & vbLf & " Device (D2) {}" & vbLf & " Method (M2) {}"
                    f.txtMain.Select(0, 0)
-                   For Each move As Object() In {New Object() {f.cmdNextMethod, 29}, New Object() {f.cmdNextMethod, 75}, New Object() {f.cmdPreviewMethode, 29},
-                                                 New Object() {f.cmdNextDevice, 59}, New Object() {f.cmdPreviewDevice, 13}, New Object() {f.cmdNextScope, 45}, New Object() {f.cmdPreviewScope, 0}}
+                   For Each move As Object() In {New Object() {f.cmdNextMethod, 29}, New Object() {f.cmdNextMethod, 75}, New Object() {f.cmdPreviousMethod, 29},
+                                                 New Object() {f.cmdNextDevice, 59}, New Object() {f.cmdPreviousDevice, 13}, New Object() {f.cmdNextScope, 45}, New Object() {f.cmdPreviousScope, 0}}
                        CType(move(0), ToolStripItem).PerformClick()
                        Assert.Equal(CInt(move(1)), f.txtMain.SelectionStart)
                    Next
                    Ui.Answer(Ui.Click("OK"), Ui.Click("OK"), Ui.Click("OK"))
-                   f.cmdPreviewScope.PerformClick()
+                   f.cmdPreviousScope.PerformClick()
                    f.txtMain.Text = ""
                    f.cmdNextMethod.PerformClick()
                    f.cmdNextDevice.PerformClick()
