@@ -442,20 +442,20 @@ Partial Public Class frmMain
                 txtMain.SaveFile(My.Settings.strReleaseFolder & strDateiname, RichTextBoxStreamType.PlainText)
 
                 ' Compilieren
-                Dim p2 As New Process
-                p2.StartInfo.FileName = Windows.Forms.Application.StartupPath & "\Intel\iasl.exe"
+                Dim myProcess As New Process
+                myProcess.StartInfo.FileName = Windows.Forms.Application.StartupPath & "\Intel\iasl.exe"
                 ' The path is quoted with Chr(34) so a folder with spaces reaches the compiler as
                 ' one argument. Apart from -sa here and -sc in the C-source handler, both release
                 ' handlers are identical.
-                p2.StartInfo.Arguments = "-bt -sa " & Chr(34) & My.Settings.strReleaseFolder & strDateiname & Chr(34)
+                myProcess.StartInfo.Arguments = "-bt -sa " & Chr(34) & My.Settings.strReleaseFolder & strDateiname & Chr(34)
                 ' The working directory decides where the compiler writes its outputs, including
                 ' the listing read below.
-                p2.StartInfo.WorkingDirectory = My.Settings.strReleaseFolder
-                p2.Start()
+                myProcess.StartInfo.WorkingDirectory = My.Settings.strReleaseFolder
+                myProcess.Start()
                 ' Blocks the UI thread until the compiler exits, so the listing is complete before
                 ' it is opened.
-                p2.WaitForExit()
-                p2.Close()
+                myProcess.WaitForExit()
+                myProcess.Close()
 
                 ' Asm-Liste Öffnen
                 Dim strFullFilename As String = My.Settings.strReleaseFolder & strDateiname
@@ -573,13 +573,13 @@ Partial Public Class frmMain
                 txtMain.SaveFile(My.Settings.strReleaseFolder & strDateiname, RichTextBoxStreamType.PlainText)
 
                 ' Compilieren
-                Dim p2 As New Process
-                p2.StartInfo.FileName = Windows.Forms.Application.StartupPath & "\Intel\iasl.exe"
-                p2.StartInfo.Arguments = "-bt -sc " & Chr(34) & My.Settings.strReleaseFolder & strDateiname & Chr(34)
-                p2.StartInfo.WorkingDirectory = My.Settings.strReleaseFolder
-                p2.Start()
-                p2.WaitForExit()
-                p2.Close()
+                Dim myProcess As New Process
+                myProcess.StartInfo.FileName = Windows.Forms.Application.StartupPath & "\Intel\iasl.exe"
+                myProcess.StartInfo.Arguments = "-bt -sc " & Chr(34) & My.Settings.strReleaseFolder & strDateiname & Chr(34)
+                myProcess.StartInfo.WorkingDirectory = My.Settings.strReleaseFolder
+                myProcess.Start()
+                myProcess.WaitForExit()
+                myProcess.Close()
 
                 ' Liste Öffnen
                 Dim strFullFilename As String = My.Settings.strReleaseFolder & strDateiname

@@ -6,31 +6,31 @@ Partial Public Class frmMain
 
 #Region "Form-Events"
     Private Sub InitKeywords()
-        Dim XMLDatei As New FileStream(Application.StartupPath & "\KeyWords.api", FileMode.Open, FileAccess.Read)
-        Dim XMLStreamReader As New StreamReader(XMLDatei)
+        Dim KeyWordsFile As New FileStream(Application.StartupPath & "\KeyWords.api", FileMode.Open, FileAccess.Read)
+        Dim KeyWordsReader As New StreamReader(KeyWordsFile)
 
         Dim intCount As Integer = 0
 
         ' Do...Loop Until counts at least one line even for an empty file, so the array size never
         ' drops below zero.
         Do
-            XMLStreamReader.ReadLine()
+            KeyWordsReader.ReadLine()
             intCount = intCount + 1
-        Loop Until XMLStreamReader.EndOfStream
-        XMLStreamReader.Close()
-        XMLDatei.Close()
+        Loop Until KeyWordsReader.EndOfStream
+        KeyWordsReader.Close()
+        KeyWordsFile.Close()
 
         Dim EntryCounter As Integer = 0
-        Dim currentLine As String = Nothing 'Für XML-Stream
+        Dim currentLine As String = Nothing
         Dim currentVal(4) As String
-        XMLDatei = New FileStream(Application.StartupPath & "\KeyWords.api", FileMode.Open, FileAccess.Read)
-        XMLStreamReader = New StreamReader(XMLDatei)
+        KeyWordsFile = New FileStream(Application.StartupPath & "\KeyWords.api", FileMode.Open, FileAccess.Read)
+        KeyWordsReader = New StreamReader(KeyWordsFile)
 
         ' The array is sized by the first pass, so it has one entry per line, blank lines
         ' included.
         ReDim Preserve KeyWordlist(intCount - 1)
         Do
-            currentLine = XMLStreamReader.ReadLine
+            currentLine = KeyWordsReader.ReadLine
             If currentLine <> Nothing Then
 
                 ' A line holds keyword;color;description;type. A line with fewer than four fields
@@ -55,9 +55,9 @@ Partial Public Class frmMain
             ' The counter also moves on for blank lines, so an entry's index always equals its
             ' line number. Blank lines leave a default entry.
             EntryCounter = EntryCounter + 1
-        Loop Until XMLStreamReader.EndOfStream
-        XMLStreamReader.Close()
-        XMLDatei.Close()
+        Loop Until KeyWordsReader.EndOfStream
+        KeyWordsReader.Close()
+        KeyWordsFile.Close()
     End Sub
 
     ''' <summary>
@@ -266,7 +266,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmdDebuggen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDebuggen.Click
-        Dim XMLDatei As FileStream = Nothing
+        Dim Debugging As FileStream = Nothing
         Try
             lblState.Text = "Debug wird durchgeführt"
             lblState.Visible = True
@@ -286,13 +286,13 @@ Partial Public Class frmMain
             ' if it is missing the error goes to the message box.
             p.WaitForExit()
 
-            XMLDatei = New FileStream(My.Settings.strDebugFolder & "\" & "Source.txt", FileMode.Open)
-            Dim XMLStreamReader As New StreamReader(XMLDatei)
+            Debugging = New FileStream(My.Settings.strDebugFolder & "\" & "Source.txt", FileMode.Open)
+            Dim DebugReader As New StreamReader(Debugging)
 
             Dim EntryCounterErrors As Integer = 0
             Dim EntryCounterWarnings As Integer = 0
-            Dim currentLine As String = Nothing 'Für XML-Stream
-            Dim currentLine2 As String = Nothing
+            Dim currentLine As String = Nothing
+            Dim strKind As String = Nothing
             Dim WorkFile As String = My.Settings.strDebugFolder & "\" & "Source.dsl"
 
             lstWarnings.Items.Clear()
@@ -307,40 +307,40 @@ Partial Public Class frmMain
             Dim CONST_LvWarnings(0) As CONST_Debug
             Dim booContains2Add As Boolean = True
 
-            Dim currentLine3 As String = Nothing
-            Dim currentLine4 As String = Nothing
-            Dim strTemp1 As String = Nothing
-            Dim strTemp2 As String = Nothing
+            Dim debugErrorLine As String = Nothing
+            Dim debugErrorDesc As String = Nothing
+            Dim debugWarningLine As String = Nothing
+            Dim debugWarningDesc As String = Nothing
             Dim intErrorIndex As Integer
             Dim intWarningIndex As Integer
 
             Do
-                currentLine = XMLStreamReader.ReadLine
+                currentLine = DebugReader.ReadLine
                 ' A message starts with a line that begins with the full path of Source.dsl. The
                 ' line after it holds the message text, so that second line is read at once and is
                 ' never checked as a header itself.
                 If currentLine <> "" And currentLine.Length > WorkFile.Length Then
                     If currentLine.Substring(0, WorkFile.Length) = WorkFile Then
-                        currentLine2 = XMLStreamReader.ReadLine()
+                        strKind = DebugReader.ReadLine()
 
                         ' Only text starting with "Error" goes to the error list. Every other
                         ' message after a path line is listed as a warning.
-                        If currentLine2.Substring(0, 5) = "Error" Then
+                        If strKind.Substring(0, 5) = "Error" Then
 
                             ' This is the text between the path and the first colon after it. For
                             ' example, WorkFile & "   42: x" gives "   42". It is stored as text,
                             ' so the same line number with different padding counts as a different
                             ' entry.
-                            currentLine3 = currentLine.Substring(WorkFile.Length, currentLine.IndexOf(":", WorkFile.Length) - WorkFile.Length)
+                            debugErrorLine = currentLine.Substring(WorkFile.Length, currentLine.IndexOf(":", WorkFile.Length) - WorkFile.Length)
                             ' The first 16 characters are kept unchanged and only the rest is
                             ' trimmed. A message line shorter than 16 characters, or shorter than
                             ' 5 in the check above, throws and ends in the message box.
-                            currentLine4 = currentLine2.Substring(0, 16) & currentLine2.Substring(16, currentLine2.Length - 16).Trim
+                            debugErrorDesc = strKind.Substring(0, 16) & strKind.Substring(16, strKind.Length - 16).Trim
 
                             For x = 0 To CONST_LvErrors.Length - 1
                                 ' A duplicate has both the same line text and the same message.
                                 ' One that differs in either is listed again.
-                                If CONST_LvErrors(x).strLine = currentLine3 And CONST_LvErrors(x).strError = currentLine4 Then
+                                If CONST_LvErrors(x).strLine = debugErrorLine And CONST_LvErrors(x).strError = debugErrorDesc Then
                                     booContains2Add = False
                                     Exit For
                                 End If
@@ -349,16 +349,16 @@ Partial Public Class frmMain
                             If booContains2Add Then
                                 intErrorIndex = CONST_LvErrors.Length
                                 ReDim Preserve CONST_LvErrors(intErrorIndex + 1)
-                                CONST_LvErrors(intErrorIndex).strLine = currentLine3
-                                CONST_LvErrors(intErrorIndex).strError = currentLine4
+                                CONST_LvErrors(intErrorIndex).strLine = debugErrorLine
+                                CONST_LvErrors(intErrorIndex).strError = debugErrorDesc
 
                                 With lstErrors
                                     .Items.Add("", 9)
                                     ' Items(EntryCounterErrors) is the item just added only
                                     ' because the list was cleared above and gets exactly one item
                                     ' per counter step.
-                                    .Items(EntryCounterErrors).SubItems.Add(currentLine3)
-                                    .Items(EntryCounterErrors).SubItems.Add(currentLine4)
+                                    .Items(EntryCounterErrors).SubItems.Add(debugErrorLine)
+                                    .Items(EntryCounterErrors).SubItems.Add(debugErrorDesc)
                                 End With
 
                                 EntryCounterErrors = EntryCounterErrors + 1
@@ -368,12 +368,12 @@ Partial Public Class frmMain
                                 booContains2Add = True
                             End If
                         Else
-                            strTemp1 = currentLine.Substring(WorkFile.Length, currentLine.IndexOf(":", WorkFile.Length) - WorkFile.Length)
-                            strTemp2 = currentLine2.Substring(0, 16) & currentLine2.Substring(16, currentLine2.Length - 16).Trim
+                            debugWarningLine = currentLine.Substring(WorkFile.Length, currentLine.IndexOf(":", WorkFile.Length) - WorkFile.Length)
+                            debugWarningDesc = strKind.Substring(0, 16) & strKind.Substring(16, strKind.Length - 16).Trim
 
 
                             For x = 0 To CONST_LvWarnings.Length - 1
-                                If CONST_LvWarnings(x).strLine = strTemp1 And CONST_LvWarnings(x).strError = strTemp2 Then
+                                If CONST_LvWarnings(x).strLine = debugWarningLine And CONST_LvWarnings(x).strError = debugWarningDesc Then
                                     booContains2Add = False
                                     Exit For
                                 End If
@@ -383,14 +383,14 @@ Partial Public Class frmMain
                             If booContains2Add Then
                                 intWarningIndex = CONST_LvWarnings.Length
                                 ReDim Preserve CONST_LvWarnings(intWarningIndex + 1)
-                                CONST_LvWarnings(intWarningIndex).strLine = strTemp1
-                                CONST_LvWarnings(intWarningIndex).strError = strTemp2
+                                CONST_LvWarnings(intWarningIndex).strLine = debugWarningLine
+                                CONST_LvWarnings(intWarningIndex).strError = debugWarningDesc
 
 
                                 With lstWarnings
                                     .Items.Add("", 8)
-                                    .Items(EntryCounterWarnings).SubItems.Add(strTemp1)
-                                    .Items(EntryCounterWarnings).SubItems.Add(strTemp2)
+                                    .Items(EntryCounterWarnings).SubItems.Add(debugWarningLine)
+                                    .Items(EntryCounterWarnings).SubItems.Add(debugWarningDesc)
                                 End With
 
                                 EntryCounterWarnings = EntryCounterWarnings + 1
@@ -405,8 +405,8 @@ Partial Public Class frmMain
                     End If
                 End If
 
-            Loop Until XMLStreamReader.EndOfStream
-            XMLDatei.Close()
+            Loop Until DebugReader.EndOfStream
+            Debugging.Close()
 
             With tabMistakeList
                 .TabPages(0).Text = EntryCounterErrors & " Fehler"
@@ -420,7 +420,7 @@ Partial Public Class frmMain
 
 
         Catch objException As Exception
-            If XMLDatei IsNot Nothing Then XMLDatei.Close()
+            If Debugging IsNot Nothing Then Debugging.Close()
             MsgBox(objException.Message, MsgBoxStyle.Exclamation, "ZENDADOR Notepad")
         End Try
         ' The label is hidden both after success and after an error.
