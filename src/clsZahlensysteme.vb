@@ -27,7 +27,7 @@ Public Class clsZahlensysteme
             arlZahlensystem.Add(intDezVorkomma Mod intBasis)
             ' Subtracting the remainder first makes the division exact. Example: 13 in base 2
             ' gives (13 - 1) / 2 = 6.
-            intDezVorkomma = CInt(CDbl(intDezVorkomma - (intDezVorkomma Mod intBasis)) / intBasis)
+            intDezVorkomma = CInt((intDezVorkomma - (intDezVorkomma Mod intBasis)) / intBasis)
             intZähler += 1
         Loop
 
@@ -81,7 +81,7 @@ Public Class clsZahlensysteme
         decPotenziert = Nothing
 
         For intZähler = 0 To strZahlensystem.Length - 1
-            Select Case strZahlensystem.Substring(intZähler, 1).ToString.ToUpper
+            Select Case strZahlensystem.Substring(intZähler, 1).ToUpper
                 Case "A"
                     intZiffer = 10
                 Case "B"

@@ -6,7 +6,7 @@ Public Class frmASCII
                 ' shows as A.
                 .Add(New ListViewItem(New String() {Chr(i), _
                                                      i, _
-                                                     CStr(Hex(i)), _
+                                                     Hex(i), _
                                                      Char.IsControl(Chr(i)), _
                                                      Char.IsSymbol(Chr(i))}))
             End With

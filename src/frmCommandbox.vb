@@ -18,7 +18,7 @@ Public Class frmCommandbox
         Try
             ' Replaces every %f, case-sensitively; an unset current path throws here and lands in
             ' the message box.
-            Dim strCommand As String = Me.txtPath.Text.ToString.Replace("%f", frmMain.strCurrentPath.ToString)
+            Dim strCommand As String = Me.txtPath.Text.Replace("%f", frmMain.strCurrentPath.ToString)
             ' Does not wait, so no exit code is seen.
             Shell(strCommand, AppWinStyle.MinimizedFocus, False)
         Catch ex As Exception

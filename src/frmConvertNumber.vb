@@ -13,11 +13,9 @@ Public Class frmConvertNumber
         ' Numeric text made only of 0 and 1 is taken as binary (e.g. "101"), other numeric text as
         ' decimal (e.g. "12"), and anything else as hex (e.g. "1F").
         If (IsNumeric(strTmp) And strTmp.Length > 0) Then
-            Dim NumericSystem As Boolean = True
             For Each ch As Char In strTmp
                 ' OrElse keeps Integer.Parse away from non-digits such as a decimal point.
                 If Not Char.IsDigit(ch) OrElse Integer.Parse(ch) > 1 Then
-                    NumericSystem = False
                     radSourceDezimal.Checked = True
                     Exit Sub
                 End If

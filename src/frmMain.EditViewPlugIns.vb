@@ -117,7 +117,7 @@ Partial Public Class frmMain
                 Dim Lines As String = Nothing
                 txtMain.Select(intLineStart, intLineEnd - intLineStart + 1)
                 For n As Integer = intLineStUP To intLineEnUP
-                    Lines = Lines & Space(4) & txtMain.Lines(n).ToString & vbCrLf
+                    Lines = Lines & Space(4) & txtMain.Lines(n) & vbCrLf
                     ' intRows counts inserted characters, not rows: 4 per line. Three lines give
                     ' 12.
                     intRows += 4
@@ -187,7 +187,7 @@ Partial Public Class frmMain
                         ' Counts removed characters. Three lines, two of them indented, give 8.
                         intRows += 4
                     Else
-                        Lines = Lines & txtMain.Lines(n).ToString & vbCrLf
+                        Lines = Lines & txtMain.Lines(n) & vbCrLf
                     End If
                 Next n
                 txtMain.SelectedRtf = HighlightWholeText(Lines)
@@ -232,7 +232,7 @@ Partial Public Class frmMain
                 Dim Lines As String = Nothing
                 txtMain.Select(intLineStart, intLineEnd - intLineStart + 1)
                 For n As Integer = intLineStUP To intLineEnUP
-                    Lines = Lines & "//" & txtMain.Lines(n).ToString & vbCrLf
+                    Lines = Lines & "//" & txtMain.Lines(n) & vbCrLf
                     intRows += 2
                 Next n
                 txtMain.SelectedRtf = HighlightWholeText(Lines)
@@ -272,7 +272,7 @@ Partial Public Class frmMain
                         Lines = Lines & txtMain.Lines(n).Substring(2, txtMain.Lines(n).Length - 2) & vbCrLf
                         intRows += 2
                     Else
-                        Lines = Lines & txtMain.Lines(n).ToString & vbCrLf
+                        Lines = Lines & txtMain.Lines(n) & vbCrLf
                     End If
                 Next n
                 txtMain.SelectedRtf = HighlightWholeText(Lines)
@@ -294,8 +294,8 @@ Partial Public Class frmMain
         Try
             ' Only files directly in the folder are deleted, not subfolders. The first failure
             ' stops the loop and is shown, and files already deleted stay deleted.
-            For Each strFile As String In Directory.GetFiles(My.Settings.strDebugFolder.ToString.ToString)
-                File.Delete(strFile.ToString)
+            For Each strFile As String In Directory.GetFiles(My.Settings.strDebugFolder)
+                File.Delete(strFile)
             Next
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation Or MsgBoxStyle.OkOnly, "ZENDADOR Notepad")
@@ -304,8 +304,8 @@ Partial Public Class frmMain
     '//clear-release-click
     Private Sub cmdClearReleasedic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClearReleasedic.Click
         Try
-            For Each strFile As String In Directory.GetFiles(My.Settings.strReleaseFolder.ToString.ToString)
-                File.Delete(strFile.ToString)
+            For Each strFile As String In Directory.GetFiles(My.Settings.strReleaseFolder)
+                File.Delete(strFile)
             Next
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation Or MsgBoxStyle.OkOnly, "ZENDADOR Notepad")
@@ -449,7 +449,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    '//explorer-preview-method
+    '//explorer-previous-method
     Private Sub cmdPreviousMethod_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPreviousMethod.Click
         If txtMain.Text <> Nothing Then
             ' Searches backwards from 0 up to the caret, which selects the nearest match before
@@ -488,7 +488,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    '//explorer-preview-device
+    '//explorer-previous-device
     Private Sub cmdPreviousDevice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPreviousDevice.Click
         If txtMain.Text <> Nothing Then
             If txtMain.Find("Device", 0, txtMain.SelectionStart, RichTextBoxFinds.Reverse) < 0 Then
@@ -500,7 +500,7 @@ Partial Public Class frmMain
             MsgBox("Es wurde kein Device gefunden!", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "ZENDADOR Notepad")
         End If
     End Sub
-    '//explorer-preview-scope
+    '//explorer-previous-scope
     Private Sub cmdPreviousScope_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPreviousScope.Click
         If txtMain.Text <> Nothing Then
             If txtMain.Find("Scope", 0, txtMain.SelectionStart, RichTextBoxFinds.Reverse) < 0 Then

@@ -40,7 +40,7 @@ Partial Public Class frmMain
                 KeyWordlist(EntryCounter).Description = currentVal(2)
                 KeyWordlist(EntryCounter).Typ = currentVal(3)
 
-                Dim strColor As String = currentVal(1).ToString
+                Dim strColor As String = currentVal(1)
                 If strColor = "Blue" Then
                     KeyWordlist(EntryCounter).Color = Color.Blue
                 ElseIf strColor = "Red" Then
@@ -158,7 +158,7 @@ Partial Public Class frmMain
                 ' This strips the folder and the last four characters. For example,
                 ' "...\PlugIns\Tool.exe" becomes "Tool".
                 sTool = sTool.Substring(sTool.LastIndexOf(Path.DirectorySeparatorChar) + 1, sTool.Length - sTool.LastIndexOf(Path.DirectorySeparatorChar) - 5)
-                cmdPlugIns.DropDownItems.Add(sTool.ToString, Nothing, AddressOf PlugIn_Click)
+                cmdPlugIns.DropDownItems.Add(sTool, Nothing, AddressOf PlugIn_Click)
             End If
         Next
 

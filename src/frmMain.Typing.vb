@@ -25,7 +25,7 @@ Partial Public Class frmMain
                 Dim p As New System.Diagnostics.Process
                 ' The path is the root node text plus the part of FullPath after the root text.
                 ' The file opens with its associated program.
-                p.StartInfo.FileName = treFile.Nodes(0).Text.Substring(0, treFile.Nodes(0).Text.Length) & treFile.SelectedNode.FullPath.Substring(treFile.Nodes(0).Text.Length, treFile.SelectedNode.FullPath.Length - treFile.Nodes(0).Text.Length)
+                p.StartInfo.FileName = treFile.Nodes(0).Text & treFile.SelectedNode.FullPath.Substring(treFile.Nodes(0).Text.Length, treFile.SelectedNode.FullPath.Length - treFile.Nodes(0).Text.Length)
                 p.Start()
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, "ZENDADOR Notepad")
@@ -39,7 +39,7 @@ Partial Public Class frmMain
         If treFile.SelectedNode.Level > 0 AndAlso treFile.SelectedNode.Name.Substring(0, 5) = "File_" Then
             Try
                 Dim p As New System.Diagnostics.Process
-                p.StartInfo.FileName = treFile.Nodes(0).Text.Substring(0, treFile.Nodes(0).Text.Length) & treFile.SelectedNode.FullPath.Substring(treFile.Nodes(0).Text.Length, treFile.SelectedNode.FullPath.Length - treFile.Nodes(0).Text.Length)
+                p.StartInfo.FileName = treFile.Nodes(0).Text & treFile.SelectedNode.FullPath.Substring(treFile.Nodes(0).Text.Length, treFile.SelectedNode.FullPath.Length - treFile.Nodes(0).Text.Length)
                 p.Start()
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, "ZENDADOR Notepad")
@@ -137,13 +137,13 @@ Partial Public Class frmMain
         ' Column 1 must hold a 1-based line number. It becomes the 0-based line index, and that
         ' whole line is selected.
         txtMain.SelectionStart = txtMain.GetFirstCharIndexFromLine(Integer.Parse(lstErrors.SelectedItems(0).SubItems(1).Text.Trim) - 1)
-        txtMain.SelectionLength = txtMain.Lines(txtMain.GetLineFromCharIndex(txtMain.SelectionStart)).ToString.Length
+        txtMain.SelectionLength = txtMain.Lines(txtMain.GetLineFromCharIndex(txtMain.SelectionStart)).Length
         txtMain.Focus()
     End Sub
 
     Private Sub lstWarnings_MouseDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstWarnings.MouseDoubleClick
         txtMain.SelectionStart = txtMain.GetFirstCharIndexFromLine(Integer.Parse(lstWarnings.SelectedItems(0).SubItems(1).Text.Trim) - 1)
-        txtMain.SelectionLength = txtMain.Lines(txtMain.GetLineFromCharIndex(txtMain.SelectionStart)).ToString.Length
+        txtMain.SelectionLength = txtMain.Lines(txtMain.GetLineFromCharIndex(txtMain.SelectionStart)).Length
         txtMain.Focus()
     End Sub
 
@@ -454,7 +454,7 @@ Partial Public Class frmMain
             If e.KeyCode = Keys.Enter Then
                 'Fall: "Enter" wurde gedrückt. 
                 Dim lngCurLine As Int32 = txtMain.GetLineFromCharIndex(txtMain.SelectionStart) - 1
-                Dim strCurHere As String = txtMain.Lines(lngCurLine).ToString
+                Dim strCurHere As String = txtMain.Lines(lngCurLine)
                 Dim CurLen As Integer = 0 'Speicherung der "Position" des Cursors nach Veränderung des Textes.
 
                 If regBlockOpen.Match(strCurHere).Success Then
