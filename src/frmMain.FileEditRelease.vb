@@ -138,27 +138,27 @@ Partial Public Class frmMain
                     End With
 
                     ' Ordner Hinzufügen
-                    For Each d As String In System.IO.Directory.GetDirectories(strCurrentPath.Substring(0, strCurrentPath.LastIndexOf(Path.DirectorySeparatorChar) + 1))
+                    For Each strFolder As String In System.IO.Directory.GetDirectories(strCurrentPath.Substring(0, strCurrentPath.LastIndexOf(Path.DirectorySeparatorChar) + 1))
                         ' Extra Ordner
-                        If d.EndsWith("System Volume Information") Then Continue For
+                        If strFolder.EndsWith("System Volume Information") Then Continue For
 
                         ' Hauptordner
-                        treFile.Nodes(0).Nodes.Add("Folder_" & d.Substring(d.LastIndexOf(Path.DirectorySeparatorChar) + 1, d.Length - (d.LastIndexOf(Path.DirectorySeparatorChar) + 1)), d.Substring(d.LastIndexOf(Path.DirectorySeparatorChar) + 1, d.Length - (d.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
+                        treFile.Nodes(0).Nodes.Add("Folder_" & strFolder.Substring(strFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFolder.Length - (strFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strFolder.Substring(strFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFolder.Length - (strFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
 
 
                         Try
                             ' Unterordner
-                            For Each d2 As String In System.IO.Directory.GetDirectories(d)
+                            For Each strUnterFolder As String In System.IO.Directory.GetDirectories(strFolder)
                                 ' intDirCount is the index of the folder node just added under
                                 ' Nodes(0). This holds because every folder node is added before any
                                 ' top-level file node, and a skipped folder is skipped before both the
                                 ' add and the increment.
-                                treFile.Nodes(0).Nodes(intDirCount).Nodes.Add("Folder_" & d2.Substring(d2.LastIndexOf(Path.DirectorySeparatorChar) + 1, d2.Length - (d2.LastIndexOf(Path.DirectorySeparatorChar) + 1)), d2.Substring(d2.LastIndexOf(Path.DirectorySeparatorChar) + 1, d2.Length - (d2.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
+                                treFile.Nodes(0).Nodes(intDirCount).Nodes.Add("Folder_" & strUnterFolder.Substring(strUnterFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1, strUnterFolder.Length - (strUnterFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strUnterFolder.Substring(strUnterFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1, strUnterFolder.Length - (strUnterFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
                             Next
 
                             ' Dateien
-                            For Each d3 As String In System.IO.Directory.GetFiles(d)
-                                treFile.Nodes(0).Nodes(intDirCount).Nodes.Add("File_" & d3.Substring(d3.LastIndexOf(Path.DirectorySeparatorChar) + 1, d3.Length - (d3.LastIndexOf(Path.DirectorySeparatorChar) + 1)), d3.Substring(d3.LastIndexOf(Path.DirectorySeparatorChar) + 1, d3.Length - (d3.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
+                            For Each strFile As String In System.IO.Directory.GetFiles(strFolder)
+                                treFile.Nodes(0).Nodes(intDirCount).Nodes.Add("File_" & strFile.Substring(strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFile.Length - (strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strFile.Substring(strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFile.Length - (strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
                             Next
                         Catch ex As UnauthorizedAccessException
                             ' A folder whose contents may not be read is listed without them.
@@ -174,11 +174,11 @@ Partial Public Class frmMain
                     If Not strFilePath.EndsWith("\") Then strFilePath = strFilePath & "\"
 
                     ' Noch im Ordner vorhande Dateien anzeigen
-                    For Each d As String In System.IO.Directory.GetFiles(strFilePath)
+                    For Each strFile As String In System.IO.Directory.GetFiles(strFilePath)
                         ' The folder path gets a trailing backslash, so for a file in a drive
                         ' root, "C:\x.dsl", the files of "C:\" are listed rather than the
                         ' drive-relative "C:".
-                        treFile.Nodes(0).Nodes.Add("File_" & d.Substring(d.LastIndexOf(Path.DirectorySeparatorChar) + 1, d.Length - (d.LastIndexOf(Path.DirectorySeparatorChar) + 1)), d.Substring(d.LastIndexOf(Path.DirectorySeparatorChar) + 1, d.Length - (d.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
+                        treFile.Nodes(0).Nodes.Add("File_" & strFile.Substring(strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFile.Length - (strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strFile.Substring(strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFile.Length - (strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
                     Next
 
                     treFile.EndUpdate()

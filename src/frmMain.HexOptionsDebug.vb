@@ -791,7 +791,7 @@ Partial Public Class frmMain
                             treFile.Nodes(0).Nodes.Add("Folder_" & strDirectoryName.Substring(strDirectoryName.LastIndexOf(Path.DirectorySeparatorChar) + 1, strDirectoryName.Length - (strDirectoryName.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strDirectoryName.Substring(strDirectoryName.LastIndexOf(Path.DirectorySeparatorChar) + 1, strDirectoryName.Length - (strDirectoryName.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
 
                             Try
-                                'Sub-sub directory
+                                'Sub directories
                                 Dim strSubDirectories() As String = IO.Directory.GetDirectories(strDirectoryName)
                                 For index2 As Integer = 0 To strSubDirectories.Length - 1
                                     Dim strSubDirectoryName As String = strSubDirectories(index2)
@@ -804,7 +804,7 @@ Partial Public Class frmMain
                                 Next
 
 
-                                'Sub directory
+                                'Files
                                 Dim strFiles() As String = IO.Directory.GetFiles(strDirectoryName)
                                 For index3 As Integer = 0 To strFiles.Length - 1
                                     Dim strFileName As String = strFiles(index3)
