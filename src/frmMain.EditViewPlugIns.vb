@@ -73,10 +73,10 @@ Partial Public Class frmMain
 
     '//mark-block
     Private Sub cmdMarkBlock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMarkBlock.Click
-        Dim intStart, intLenght As Integer
-        intStart = txtMain.GetLineFromCharIndex(txtMain.SelectionStart)
-        intLenght = txtMain.GetLineFromCharIndex(txtMain.SelectionStart + txtMain.SelectionLength)
-        txtMain.Select(txtMain.GetFirstCharIndexFromLine(intStart), txtMain.GetFirstCharIndexFromLine(intLenght + 1) - 1 - txtMain.GetFirstCharIndexFromLine(intStart))
+        Dim intStartLine, intEndLine As Integer
+        intStartLine = txtMain.GetLineFromCharIndex(txtMain.SelectionStart)
+        intEndLine = txtMain.GetLineFromCharIndex(txtMain.SelectionStart + txtMain.SelectionLength)
+        txtMain.Select(txtMain.GetFirstCharIndexFromLine(intStartLine), txtMain.GetFirstCharIndexFromLine(intEndLine + 1) - 1 - txtMain.GetFirstCharIndexFromLine(intStartLine))
     End Sub
 
     '//tab-left-click
@@ -91,13 +91,12 @@ Partial Public Class frmMain
             ' lands in the empty Catch, so the unlock after the Try still runs.
             LockWindowUpdate(txtMain.Handle)
             Try
-                Dim intRows As Integer = 0
+                Dim intShift As Integer = 0
                 Dim intSelectionStart As Integer = txtMain.SelectionStart
-                Dim strAll As String = txtMain.Text
                 Dim intLineStart As Integer = txtMain.GetFirstCharIndexFromLine(txtMain.GetLineFromCharIndex(txtMain.SelectionStart))
                 Dim intLineEnd As Integer = txtMain.GetFirstCharIndexFromLine(txtMain.GetLineFromCharIndex(txtMain.SelectionStart + txtMain.SelectionLength - 1))
-                Dim intLineStUP As Integer = txtMain.GetLineFromCharIndex(intLineStart)
-                Dim intLineEnUP As Integer = txtMain.GetLineFromCharIndex(intLineEnd)
+                Dim intStartLine As Integer = txtMain.GetLineFromCharIndex(intLineStart)
+                Dim intEndLine As Integer = txtMain.GetLineFromCharIndex(intLineEnd)
                 ' Worked example: the last line starts at 20 and is 8 long, so intLineEnd becomes
                 ' 28, the index of its line break. Select(start, 28 - start + 1) therefore
                 ' includes that break, and the replacement below supplies a new vbCrLf for it.
@@ -105,8 +104,8 @@ Partial Public Class frmMain
                 ' The same caret-at-line-start test as in CommentOut. Any selection within one
                 ' line also takes this branch and indents only from the caret onward, not the
                 ' whole line.
-                If intLineStart = intLineEnd + 1 Or intLineStUP = intLineEnUP Then
-                    txtMain.Select(intSelectionStart, txtMain.Lines(intLineStUP).Length - (intSelectionStart - intLineStart)) 'Maximalzeile der Markierung ist die länge der markierung...
+                If intLineStart = intLineEnd + 1 Or intStartLine = intEndLine Then
+                    txtMain.Select(intSelectionStart, txtMain.Lines(intStartLine).Length - (intSelectionStart - intLineStart)) 'Maximalzeile der Markierung ist die länge der markierung...
                     ' The four spaces go in at the caret, not at the line start. Removing "\par "
                     ' from the RTF keeps the trailing vbCrLf from adding a line break.
                     txtMain.SelectedRtf = HighlightWholeText(Space(4) & txtMain.SelectedText & vbCrLf).Replace("\par ", "")
@@ -116,16 +115,16 @@ Partial Public Class frmMain
                 End If
                 Dim Lines As String = Nothing
                 txtMain.Select(intLineStart, intLineEnd - intLineStart + 1)
-                For n As Integer = intLineStUP To intLineEnUP
+                For n As Integer = intStartLine To intEndLine
                     Lines = Lines & Space(4) & txtMain.Lines(n) & vbCrLf
-                    ' intRows counts inserted characters, not rows: 4 per line. Three lines give
+                    ' intShift counts the inserted characters, 4 per line: three lines give
                     ' 12.
-                    intRows += 4
+                    intShift += 4
                 Next n
                 txtMain.SelectedRtf = HighlightWholeText(Lines)
                 ' Shifts the end by the inserted characters, so the reselect below covers the same
                 ' lines and a repeated press indents them again.
-                intLineEnd += intRows
+                intLineEnd += intShift
                 txtMain.SelectionStart = intLineStart
                 txtMain.Select(intLineStart, intLineEnd - intLineStart + 1)
             Catch ex As Exception
@@ -139,16 +138,15 @@ Partial Public Class frmMain
         If txtMain.Text <> Nothing Then
             LockWindowUpdate(txtMain.Handle)
             Try
-                Dim intRows As Integer = 0
+                Dim intShift As Integer = 0
                 Dim intSelectionStart As Integer = txtMain.SelectionStart
-                Dim strAll As String = txtMain.Text
                 Dim intLineStart As Integer = txtMain.GetFirstCharIndexFromLine(txtMain.GetLineFromCharIndex(txtMain.SelectionStart))
                 Dim intLineEnd As Integer = txtMain.GetFirstCharIndexFromLine(txtMain.GetLineFromCharIndex(txtMain.SelectionStart + txtMain.SelectionLength - 1))
-                Dim intLineStUP As Integer = txtMain.GetLineFromCharIndex(intLineStart)
-                Dim intLineEnUP As Integer = txtMain.GetLineFromCharIndex(intLineEnd)
+                Dim intStartLine As Integer = txtMain.GetLineFromCharIndex(intLineStart)
+                Dim intEndLine As Integer = txtMain.GetLineFromCharIndex(intLineEnd)
                 intLineEnd += txtMain.Lines(txtMain.GetLineFromCharIndex(txtMain.SelectionStart + txtMain.SelectionLength - 1)).Length 'Wenn er nur die Zeile markiert wird das letze Zeichen nicht selektiert allso muss es auf die gesamte länge erweitert werden
-                If intLineStart = intLineEnd + 1 Or intLineStUP = intLineEnUP Then
-                    txtMain.Select(intSelectionStart, txtMain.Lines(intLineStUP).Length - (intSelectionStart - intLineStart)) 'Maximalzeile der Markierung ist die länge der markierung...
+                If intLineStart = intLineEnd + 1 Or intStartLine = intEndLine Then
+                    txtMain.Select(intSelectionStart, txtMain.Lines(intStartLine).Length - (intSelectionStart - intLineStart)) 'Maximalzeile der Markierung ist die länge der markierung...
                     ' Fewer than 4 characters after the caret go to the test of the 4 before it.
                     If txtMain.SelectedText.StartsWith(Space(4)) Then
                         txtMain.SelectedRtf = HighlightWholeText(txtMain.SelectedText.Substring(4, txtMain.SelectedText.Length - 4))
@@ -161,7 +159,7 @@ Partial Public Class frmMain
                         If intSelectionStart - 4 >= 0 Then
                             ' Moves the selection back 4 characters, and takes at least 4, to
                             ' test whether the 4 characters before the caret are spaces.
-                            txtMain.Select(intSelectionStart - 4, Math.Max(txtMain.Lines(intLineStUP).Length - (intSelectionStart - intLineStart), 4))
+                            txtMain.Select(intSelectionStart - 4, Math.Max(txtMain.Lines(intStartLine).Length - (intSelectionStart - intLineStart), 4))
                             If txtMain.SelectedText.Substring(0, 4) = Space(4) Then
                                 txtMain.SelectedRtf = HighlightWholeText(txtMain.SelectedText.Substring(4, txtMain.SelectedText.Length - 4))
                                 txtMain.SelectionLength = 0
@@ -179,19 +177,19 @@ Partial Public Class frmMain
                 End If
                 Dim Lines As String = Nothing
                 txtMain.Select(intLineStart, intLineEnd - intLineStart + 1)
-                For n As Integer = intLineStUP To intLineEnUP
+                For n As Integer = intStartLine To intEndLine
                     ' Only a line starting with four spaces loses them. Lines with fewer spaces or
                     ' a tab stay as they are.
                     If txtMain.Lines(n).StartsWith(Space(4)) Then
                         Lines = Lines & txtMain.Lines(n).Substring(4, txtMain.Lines(n).Length - 4) & vbCrLf
                         ' Counts removed characters. Three lines, two of them indented, give 8.
-                        intRows += 4
+                        intShift += 4
                     Else
                         Lines = Lines & txtMain.Lines(n) & vbCrLf
                     End If
                 Next n
                 txtMain.SelectedRtf = HighlightWholeText(Lines)
-                intLineEnd -= intRows
+                intLineEnd -= intShift
                 txtMain.SelectionStart = intLineStart
                 txtMain.Select(intLineStart, intLineEnd - intLineStart + 1)
             Catch ex As Exception
@@ -213,31 +211,30 @@ Partial Public Class frmMain
     '//comment-out
     Private Sub CommentOut()
         If txtMain.Text <> Nothing Then
-            Dim intRows As Integer = 0
-            Dim strAll As String = txtMain.Text
+            Dim intShift As Integer = 0
             Dim intLineStart As Integer = txtMain.GetFirstCharIndexFromLine(txtMain.GetLineFromCharIndex(txtMain.SelectionStart))
             Dim intLineEnd As Integer = txtMain.GetFirstCharIndexFromLine(txtMain.GetLineFromCharIndex(txtMain.SelectionStart + txtMain.SelectionLength - 1))
-            Dim intLineStUP As Integer = txtMain.GetLineFromCharIndex(intLineStart)
-            Dim intLineEnUP As Integer = txtMain.GetLineFromCharIndex(intLineEnd)
+            Dim intStartLine As Integer = txtMain.GetLineFromCharIndex(intLineStart)
+            Dim intEndLine As Integer = txtMain.GetLineFromCharIndex(intLineEnd)
             intLineEnd += txtMain.Lines(txtMain.GetLineFromCharIndex(txtMain.SelectionStart + txtMain.SelectionLength - 1)).Length
             ' With no selection and the caret at a line start, SelectionStart - 1 falls on the
             ' previous line. That line's start plus its length plus 1 equals intLineStart, so this
             ' test catches that case. Example: previous line starts at 10 and is 5 long, so 10 + 5
             ' + 1 = 16, the start of the caret's line.
             If intLineStart = intLineEnd + 1 Then
-                txtMain.Select(intLineStart, txtMain.Lines(intLineStUP).Length)
+                txtMain.Select(intLineStart, txtMain.Lines(intStartLine).Length)
                 txtMain.SelectedRtf = HighlightWholeText("//" & txtMain.SelectedText & vbCrLf).Replace("\par ", "")
-                intRows += 2
+                intShift += 2
             Else
                 Dim Lines As String = Nothing
                 txtMain.Select(intLineStart, intLineEnd - intLineStart + 1)
-                For n As Integer = intLineStUP To intLineEnUP
+                For n As Integer = intStartLine To intEndLine
                     Lines = Lines & "//" & txtMain.Lines(n) & vbCrLf
-                    intRows += 2
+                    intShift += 2
                 Next n
                 txtMain.SelectedRtf = HighlightWholeText(Lines)
             End If
-            intLineEnd += intRows
+            intLineEnd += intShift
             txtMain.SelectionStart = intLineStart
             ' Reselects the commented lines, with the end shifted by the added "//" characters, 2
             ' per line.
@@ -248,29 +245,28 @@ Partial Public Class frmMain
     '//comment-in
     Private Sub CommentIn()
         If txtMain.Text <> Nothing Then
-            Dim intRows As Integer = 0
-            Dim strAll As String = txtMain.Text
+            Dim intShift As Integer = 0
             Dim intLineStart As Integer = txtMain.GetFirstCharIndexFromLine(txtMain.GetLineFromCharIndex(txtMain.SelectionStart))
             Dim intLineEnd As Integer = txtMain.GetFirstCharIndexFromLine(txtMain.GetLineFromCharIndex(txtMain.SelectionStart + txtMain.SelectionLength - 1))
-            Dim intLineStUP As Integer = txtMain.GetLineFromCharIndex(intLineStart)
-            Dim intLineEnUP As Integer = txtMain.GetLineFromCharIndex(intLineEnd)
+            Dim intStartLine As Integer = txtMain.GetLineFromCharIndex(intLineStart)
+            Dim intEndLine As Integer = txtMain.GetLineFromCharIndex(intLineEnd)
             intLineEnd += txtMain.Lines(txtMain.GetLineFromCharIndex(txtMain.SelectionStart + txtMain.SelectionLength - 1)).Length
             If intLineStart = intLineEnd + 1 Then
                 ' intLineEnd is the previous line's end here: the caret's line ends the reselect.
-                intLineEnd = intLineStart + txtMain.Lines(intLineStUP).Length - 1
-                txtMain.Select(intLineStart, txtMain.Lines(intLineStUP).Length)
+                intLineEnd = intLineStart + txtMain.Lines(intStartLine).Length - 1
+                txtMain.Select(intLineStart, txtMain.Lines(intStartLine).Length)
                 ' Only a "//" at the very start of the line is removed. An indented "  //" stays.
                 If txtMain.SelectedText.StartsWith("//") Then
                     txtMain.SelectedRtf = HighlightWholeText(txtMain.SelectedText.Substring(2, txtMain.SelectedText.Length - 2))
-                    intRows += 2
+                    intShift += 2
                 End If
             Else
                 Dim Lines As String = Nothing
                 txtMain.Select(intLineStart, intLineEnd - intLineStart + 1)
-                For n As Integer = intLineStUP To intLineEnUP
+                For n As Integer = intStartLine To intEndLine
                     If txtMain.Lines(n).StartsWith("//") Then
                         Lines = Lines & txtMain.Lines(n).Substring(2, txtMain.Lines(n).Length - 2) & vbCrLf
-                        intRows += 2
+                        intShift += 2
                     Else
                         Lines = Lines & txtMain.Lines(n) & vbCrLf
                     End If
@@ -278,7 +274,7 @@ Partial Public Class frmMain
                 txtMain.SelectedRtf = HighlightWholeText(Lines)
             End If
             ' Shifts the end back by 2 for each line that lost its "//".
-            intLineEnd -= intRows
+            intLineEnd -= intShift
             txtMain.SelectionStart = intLineStart
             txtMain.Select(intLineStart, intLineEnd - intLineStart + 1)
         End If

@@ -5,7 +5,7 @@ Module mdlHighlighting
     ''' Turns plain text into a complete RTF document. Nothing or an empty string is returned
     ''' unchanged, not as RTF.
     ''' </summary>
-    Public Function HighlightWholeText(ByVal rtb As String) As String
+    Public Function HighlightWholeText(ByVal strText As String) As String
         'http://www.codeproject.com/vb/net/Highlight_Keywords.asp
 
         Dim RTF_Float, RTF_First, RTF_Last As String 'Generic
@@ -35,7 +35,7 @@ Module mdlHighlighting
         ' Closes the group opened by "{\rtf1" in RTF_Float.
         FontstyleAt = "}"
 
-        HighlightWholeText = rtb
+        HighlightWholeText = strText
 
         RTF_Last = "\par "
 
