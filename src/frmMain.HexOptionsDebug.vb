@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Security.AccessControl
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 

@@ -424,7 +424,7 @@ Partial Public Class frmMain
             ' wenn mit den pfeiltasten und anderen bewegt wird
             ' zb von z u x 
 
-            If ((e.KeyCode > 33 And e.KeyCode < 41)) Or ((e.KeyCode > 33 And e.KeyCode < 40) And e.Shift = True) Or e.KeyCode = Keys.ShiftKey Or e.KeyCode = Keys.Tab Then 'Anstatt Parser -> alternative Implementierung, die sich mehr an Autoformattierung hält
+            If ((e.KeyCode > Keys.PageUp And e.KeyCode <= Keys.Down)) Or ((e.KeyCode > Keys.PageUp And e.KeyCode < Keys.Down) And e.Shift = True) Or e.KeyCode = Keys.ShiftKey Or e.KeyCode = Keys.Tab Then 'Anstatt Parser -> alternative Implementierung, die sich mehr an Autoformattierung hält
                 ' Codes 34 to 40 are PageDown, End, Home and the arrow keys. Moving only resets
                 ' the typing colour to black, so new text does not inherit a keyword colour, and
                 ' it skips recolouring.
@@ -453,8 +453,8 @@ Partial Public Class frmMain
 
             If e.KeyCode = Keys.Enter Then
                 'Fall: "Enter" wurde gedrückt. 
-                Dim lngCurLine As Int32 = txtMain.GetLineFromCharIndex(txtMain.SelectionStart) - 1
-                Dim strCurHere As String = txtMain.Lines(lngCurLine)
+                Dim intCurLine As Int32 = txtMain.GetLineFromCharIndex(txtMain.SelectionStart) - 1
+                Dim strCurHere As String = txtMain.Lines(intCurLine)
                 Dim CurLen As Integer = 0 'Speicherung der "Position" des Cursors nach Veränderung des Textes.
 
                 If regBlockOpen.Match(strCurHere).Success Then
@@ -481,8 +481,8 @@ Partial Public Class frmMain
                 ' Light weight parser
                 With txtMain
                     ' Eigentlich sollte man davon ausgehen, dass sich die Zeile vorher nicht verändert hat...
-                    .SelectionStart = txtMain.GetFirstCharIndexFromLine(lngCurLine + 1)
-                    .SelectionLength = txtMain.Lines(lngCurLine + 1).Length
+                    .SelectionStart = txtMain.GetFirstCharIndexFromLine(intCurLine + 1)
+                    .SelectionLength = txtMain.Lines(intCurLine + 1).Length
                     ' Removing the RTF paragraph marks keeps the replacement from adding a line
                     ' break to the document, so the line count stays unchanged. An empty line has
                     ' nothing to colour.
