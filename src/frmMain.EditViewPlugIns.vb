@@ -587,18 +587,18 @@ Partial Public Class frmMain
             Dim intCount As Integer = 0
             ' FullPath joins node texts with the tree's PathSeparator, so each node's Text must be
             ' the plain folder name.
-            For Each Packet As String In Directory.GetDirectories(e.Node.FullPath)
+            For Each strFolder As String In Directory.GetDirectories(e.Node.FullPath)
                 ' The "Folder_" and "File_" key prefixes keep a folder and a file with the same
                 ' name apart. Image 3 marks folders, 4 marks files.
-                e.Node.Nodes.Add("Folder_" & Packet.Substring(Packet.LastIndexOf(Path.DirectorySeparatorChar) + 1, Packet.Length - (Packet.LastIndexOf(Path.DirectorySeparatorChar) + 1)), Packet.Substring(Packet.LastIndexOf(Path.DirectorySeparatorChar) + 1, Packet.Length - (Packet.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
+                e.Node.Nodes.Add("Folder_" & strFolder.Substring(strFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFolder.Length - (strFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strFolder.Substring(strFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFolder.Length - (strFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
                 Try
-                    For Each subPacket As String In Directory.GetDirectories(Packet)
+                    For Each strUnterFolder As String In Directory.GetDirectories(strFolder)
                         ' intCount indexes the folder node just added. This holds because Clear ran
                         ' first and every folder is added before any file.
-                        e.Node.Nodes(intCount).Nodes.Add("Folder_" & subPacket.Substring(subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subPacket.Length - (subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), subPacket.Substring(subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subPacket.Length - (subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
+                        e.Node.Nodes(intCount).Nodes.Add("Folder_" & strUnterFolder.Substring(strUnterFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1, strUnterFolder.Length - (strUnterFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strUnterFolder.Substring(strUnterFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1, strUnterFolder.Length - (strUnterFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
                     Next
-                    For Each subsubPacket As String In Directory.GetFiles(Packet)
-                        e.Node.Nodes(intCount).Nodes.Add("File_" & subsubPacket.Substring(subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subsubPacket.Length - (subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), subsubPacket.Substring(subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subsubPacket.Length - (subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
+                    For Each strFile As String In Directory.GetFiles(strFolder)
+                        e.Node.Nodes(intCount).Nodes.Add("File_" & strFile.Substring(strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFile.Length - (strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strFile.Substring(strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFile.Length - (strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
                     Next
                 Catch ex As UnauthorizedAccessException
                     ' A folder whose contents may not be read is listed without them.
@@ -624,17 +624,17 @@ Partial Public Class frmMain
                 ' trailing backslash.
                 .Nodes(0).Text = strCurrentPath.Substring(0, strCurrentPath.LastIndexOf(Path.DirectorySeparatorChar) + 1)
             End With
-            For Each Packet As String In Directory.GetDirectories(strCurrentPath.Substring(0, strCurrentPath.LastIndexOf(Path.DirectorySeparatorChar) + 1))
+            For Each strFolder As String In Directory.GetDirectories(strCurrentPath.Substring(0, strCurrentPath.LastIndexOf(Path.DirectorySeparatorChar) + 1))
                 ' Reading this folder is normally denied. Listing it would throw and abort the
                 ' refresh.
-                If Packet.EndsWith("System Volume Information") = False Then
-                    treFile.Nodes(0).Nodes.Add("Folder_" & Packet.Substring(Packet.LastIndexOf(Path.DirectorySeparatorChar) + 1, Packet.Length - (Packet.LastIndexOf(Path.DirectorySeparatorChar) + 1)), Packet.Substring(Packet.LastIndexOf(Path.DirectorySeparatorChar) + 1, Packet.Length - (Packet.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
+                If strFolder.EndsWith("System Volume Information") = False Then
+                    treFile.Nodes(0).Nodes.Add("Folder_" & strFolder.Substring(strFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFolder.Length - (strFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strFolder.Substring(strFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFolder.Length - (strFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
                     Try
-                        For Each subPacket As String In Directory.GetDirectories(Packet)
-                            treFile.Nodes(0).Nodes(intCount).Nodes.Add("Folder_" & subPacket.Substring(subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subPacket.Length - (subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), subPacket.Substring(subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subPacket.Length - (subPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
+                        For Each strUnterFolder As String In Directory.GetDirectories(strFolder)
+                            treFile.Nodes(0).Nodes(intCount).Nodes.Add("Folder_" & strUnterFolder.Substring(strUnterFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1, strUnterFolder.Length - (strUnterFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strUnterFolder.Substring(strUnterFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1, strUnterFolder.Length - (strUnterFolder.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 3, 3)
                         Next
-                        For Each subsubPacket As String In Directory.GetFiles(Packet)
-                            treFile.Nodes(0).Nodes(intCount).Nodes.Add("File_" & subsubPacket.Substring(subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subsubPacket.Length - (subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), subsubPacket.Substring(subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1, subsubPacket.Length - (subsubPacket.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
+                        For Each strFile As String In Directory.GetFiles(strFolder)
+                            treFile.Nodes(0).Nodes(intCount).Nodes.Add("File_" & strFile.Substring(strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFile.Length - (strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1)), strFile.Substring(strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1, strFile.Length - (strFile.LastIndexOf(Path.DirectorySeparatorChar) + 1)), 4, 4)
                         Next
                     Catch ex As UnauthorizedAccessException
                         ' A folder whose contents may not be read is listed without them.
