@@ -26,7 +26,7 @@ Partial Public Class frmMain
                         Data = r.ReadToEnd
 
                         ' Datei-Header Anpassen
-                        strCurrentPath = (.dlgFileOpen.FileName)
+                        strCurrentPath = .dlgFileOpen.FileName
                         Me.Text = strCurrentPath & " - ZENDADOR Notepad"
 
                         ' Datei Schließen
@@ -41,11 +41,11 @@ Partial Public Class frmMain
                     ' unedited.
                     booIsEdit = False
                     Dim intPos As Integer
-                    Dim strTemp As String = Nothing
+                    Dim strCaption As String = Nothing
                     ' MatchCase keeps lowercase words from matching, and NoHighlight leaves the
                     ' selection as it is. Every occurrence counts, including ones inside comments
                     ' or longer identifiers.
-                    Dim fndTemp As RichTextBoxFinds = RichTextBoxFinds.NoHighlight Or RichTextBoxFinds.MatchCase
+                    Dim FindOptions As RichTextBoxFinds = RichTextBoxFinds.NoHighlight Or RichTextBoxFinds.MatchCase
 
 
                     ' STATUS / CODE-EXPLORER >>
@@ -67,23 +67,23 @@ Partial Public Class frmMain
                         ' Find returns -1 when nothing more is found, which ends the loop. The
                         ' increment below moves the start past the current match so the same match
                         ' is not found again.
-                        intPos = txtMain.Find("Method", intPos, fndTemp)
+                        intPos = txtMain.Find("Method", intPos, FindOptions)
                         If intPos >= 0 Then
                             ' Zeile
-                            strTemp = txtMain.Lines(txtMain.GetLineFromCharIndex(intPos)).Trim
+                            strCaption = txtMain.Lines(txtMain.GetLineFromCharIndex(intPos)).Trim
 
-                            strTemp = strTemp.Replace("Method", "")
-                            strTemp = strTemp.Replace("(", "")
-                            strTemp = strTemp.Replace(")", "")
+                            strCaption = strCaption.Replace("Method", "")
+                            strCaption = strCaption.Replace("(", "")
+                            strCaption = strCaption.Replace(")", "")
 
                             ' Turns the cleaned line into "name (argument)": "Method (_STA, 0)"
                             ' becomes "_STA, 0" after the replacements and then "_STA (0)". A line
                             ' without a comma, "Method (_STA)", keeps just the name.
-                            If strTemp.Contains(",") Then strTemp = strTemp.Substring(0, strTemp.IndexOf(",")) & " (" & strTemp.Substring(strTemp.IndexOf(",") + 1, strTemp.Length - (strTemp.IndexOf(",") + 1)).Trim & ")"
+                            If strCaption.Contains(",") Then strCaption = strCaption.Substring(0, strCaption.IndexOf(",")) & " (" & strCaption.Substring(strCaption.IndexOf(",") + 1, strCaption.Length - (strCaption.IndexOf(",") + 1)).Trim & ")"
 
                             ' Key and text are the same. TreeNodeCollection accepts duplicate
                             ' keys, so a name that occurs twice is listed twice.
-                            treTextExplorer.Nodes(1).Nodes.Add(strTemp, strTemp, 0, 0)
+                            treTextExplorer.Nodes(1).Nodes.Add(strCaption, strCaption, 0, 0)
                             intPos += 1
                         End If
                     End While
@@ -91,15 +91,15 @@ Partial Public Class frmMain
                     ' Scope-Search
                     intPos = 0
                     While intPos >= 0
-                        intPos = txtMain.Find("Scope", intPos, fndTemp)
+                        intPos = txtMain.Find("Scope", intPos, FindOptions)
                         If intPos >= 0 Then
                             ' Zeile
-                            strTemp = txtMain.Lines(txtMain.GetLineFromCharIndex(intPos)).Trim
+                            strCaption = txtMain.Lines(txtMain.GetLineFromCharIndex(intPos)).Trim
 
-                            strTemp = strTemp.Replace("Scope", "")
-                            strTemp = strTemp.Replace("(", "")
-                            strTemp = strTemp.Replace(")", "")
-                            treTextExplorer.Nodes(2).Nodes.Add(strTemp, strTemp, 2, 2)
+                            strCaption = strCaption.Replace("Scope", "")
+                            strCaption = strCaption.Replace("(", "")
+                            strCaption = strCaption.Replace(")", "")
+                            treTextExplorer.Nodes(2).Nodes.Add(strCaption, strCaption, 2, 2)
                             intPos += 1
                         End If
                     End While
@@ -107,15 +107,15 @@ Partial Public Class frmMain
                     ' Device all
                     intPos = 0
                     While intPos >= 0
-                        intPos = txtMain.Find("Device", intPos, fndTemp)
+                        intPos = txtMain.Find("Device", intPos, FindOptions)
                         If intPos >= 0 Then
                             ' Zeile
-                            strTemp = txtMain.Lines(txtMain.GetLineFromCharIndex(intPos)).Trim
+                            strCaption = txtMain.Lines(txtMain.GetLineFromCharIndex(intPos)).Trim
 
-                            strTemp = strTemp.Replace("Device", "")
-                            strTemp = strTemp.Replace("(", "")
-                            strTemp = strTemp.Replace(")", "")
-                            treTextExplorer.Nodes(0).Nodes.Add(strTemp, strTemp, 1, 1)
+                            strCaption = strCaption.Replace("Device", "")
+                            strCaption = strCaption.Replace("(", "")
+                            strCaption = strCaption.Replace(")", "")
+                            treTextExplorer.Nodes(0).Nodes.Add(strCaption, strCaption, 1, 1)
                             intPos += 1
                         End If
                     End While
