@@ -467,8 +467,8 @@ Partial Public Class frmMain
             Dim strCurrentLine, strKind As String
             Dim intWarnings, intErrors As Integer
             Dim intWarningCounter, intErrorCounter As Integer
-            Dim CONST_Debug() As CONST_Debug
-            Dim CONST_Warning() As CONST_Debug
+            Dim CONST_LvErrors() As CONST_Debug
+            Dim CONST_LvWarnings() As CONST_Debug
             Dim debugError As Boolean
             Dim debugErrorLine, debugErrorDesc As String
             Dim debugWarningLine, debugWarningDesc As String
@@ -500,8 +500,8 @@ Partial Public Class frmMain
             lstWarnings.Items.Clear()
             lstErrors.Items.Clear()
             tabMistakeList.SelectedIndex = 0
-            ReDim CONST_Debug(0)
-            ReDim CONST_Warning(0)
+            ReDim CONST_LvErrors(0)
+            ReDim CONST_LvWarnings(0)
             ' debugError starts True and is put back to True after each duplicate, so errors
             ' and warnings can share one flag.
             debugError = True
@@ -529,21 +529,21 @@ Partial Public Class frmMain
                             ' A message counts as a duplicate only when both the line text and
                             ' the description match an earlier entry; duplicates are neither
                             ' listed nor counted.
-                            For x As Integer = 0 To CONST_Debug.Length - 1
-                                If CONST_Debug(x).strLine = debugErrorLine And CONST_Debug(x).strError = debugErrorDesc Then
+                            For x As Integer = 0 To CONST_LvErrors.Length - 1
+                                If CONST_LvErrors(x).strLine = debugErrorLine And CONST_LvErrors(x).strError = debugErrorDesc Then
                                     debugError = False
                                     Exit For
                                 End If
                             Next
 
                             If debugError Then
-                                intErrors = CONST_Debug.Length
-                                ' intErrors is only a slot index into CONST_Debug; the number
+                                intErrors = CONST_LvErrors.Length
+                                ' intErrors is only a slot index into CONST_LvErrors; the number
                                 ' shown on the tab is intErrorCounter, which also indexes
                                 ' lstErrors.Items.
-                                ReDim Preserve CONST_Debug(intErrors + 1)
-                                CONST_Debug(intErrors).strLine = debugErrorLine
-                                CONST_Debug(intErrors).strError = debugErrorDesc
+                                ReDim Preserve CONST_LvErrors(intErrors + 1)
+                                CONST_LvErrors(intErrors).strLine = debugErrorLine
+                                CONST_LvErrors(intErrors).strError = debugErrorDesc
 
                                 With lstErrors
                                     .Items.Add("", 9)
@@ -559,18 +559,18 @@ Partial Public Class frmMain
                             debugWarningLine = strCurrentLine.Substring(strDebugPath.Length, strCurrentLine.IndexOf(":", strDebugPath.Length) - strDebugPath.Length)
                             debugWarningDesc = strKind.Substring(0, 16) & strKind.Substring(16, strKind.Length - 16).Trim
 
-                            For x As Integer = 0 To CONST_Warning.Length - 1
-                                If CONST_Warning(x).strLine = debugWarningLine And CONST_Warning(x).strError = debugWarningDesc Then
+                            For x As Integer = 0 To CONST_LvWarnings.Length - 1
+                                If CONST_LvWarnings(x).strLine = debugWarningLine And CONST_LvWarnings(x).strError = debugWarningDesc Then
                                     debugError = False
                                     Exit For
                                 End If
                             Next
 
                             If debugError Then
-                                intWarnings = CONST_Warning.Length
-                                ReDim Preserve CONST_Warning(intWarnings + 1)
-                                CONST_Warning(intWarnings).strLine = debugWarningLine
-                                CONST_Warning(intWarnings).strError = debugWarningDesc
+                                intWarnings = CONST_LvWarnings.Length
+                                ReDim Preserve CONST_LvWarnings(intWarnings + 1)
+                                CONST_LvWarnings(intWarnings).strLine = debugWarningLine
+                                CONST_LvWarnings(intWarnings).strError = debugWarningDesc
 
                                 With lstWarnings
                                     .Items.Add("", 8)
