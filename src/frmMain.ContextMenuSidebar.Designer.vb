@@ -18,7 +18,7 @@ Partial Class frmMain
     Friend WithEvents lblCol As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents barCommentIn As System.Windows.Forms.ToolStripButton
     Friend WithEvents barCommentOut As System.Windows.Forms.ToolStripButton
-    Friend WithEvents cenToDoComment As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents conToDoComment As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents cmdAusschnitt As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents cmdTabRight As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents cmdTabLeft As System.Windows.Forms.ToolStripMenuItem

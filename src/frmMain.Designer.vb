@@ -189,7 +189,7 @@ Partial Class frmMain
         Me.conCopyAll = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator21 = New System.Windows.Forms.ToolStripSeparator
         Me.conConvertNumber = New System.Windows.Forms.ToolStripMenuItem
-        Me.cenToDoComment = New System.Windows.Forms.ToolStripMenuItem
+        Me.conToDoComment = New System.Windows.Forms.ToolStripMenuItem
         Me.imgMain = New System.Windows.Forms.ImageList(Me.components)
         Me.dlgFileSave = New System.Windows.Forms.SaveFileDialog
         Me.dlgFileOpen = New System.Windows.Forms.OpenFileDialog
@@ -1453,7 +1453,7 @@ Partial Class frmMain
         '
         'conMain
         '
-        Me.conMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.conCut, Me.conCopy, Me.conPast, Me.conCopyAll, Me.ToolStripSeparator21, Me.conConvertNumber, Me.cenToDoComment})
+        Me.conMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.conCut, Me.conCopy, Me.conPast, Me.conCopyAll, Me.ToolStripSeparator21, Me.conConvertNumber, Me.conToDoComment})
         Me.conMain.Name = "conMain"
         Me.conMain.Size = New System.Drawing.Size(167, 142)
         '
@@ -1500,13 +1500,13 @@ Partial Class frmMain
         Me.conConvertNumber.Size = New System.Drawing.Size(166, 22)
         Me.conConvertNumber.Text = "Nummernkonverter"
         '
-        'cenToDoComment
+        'conToDoComment
         '
-        Me.cenToDoComment.Image = CType(resources.GetObject("cenToDoComment.Image"), System.Drawing.Image)
-        Me.cenToDoComment.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.cenToDoComment.Name = "cenToDoComment"
-        Me.cenToDoComment.Size = New System.Drawing.Size(166, 22)
-        Me.cenToDoComment.Text = "ToDo Kommentar"
+        Me.conToDoComment.Image = CType(resources.GetObject("conToDoComment.Image"), System.Drawing.Image)
+        Me.conToDoComment.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.conToDoComment.Name = "conToDoComment"
+        Me.conToDoComment.Size = New System.Drawing.Size(166, 22)
+        Me.conToDoComment.Text = "ToDo Kommentar"
         '
         'imgMain
         '

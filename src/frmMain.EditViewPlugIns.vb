@@ -281,7 +281,7 @@ Partial Public Class frmMain
     End Sub
 
     '//todo-comment-click
-    Private Sub cenToDoComment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cenToDoComment.Click
+    Private Sub conToDoComment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles conToDoComment.Click
         frmToDoComment.Show()
     End Sub
 

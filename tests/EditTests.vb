@@ -262,7 +262,7 @@ Public Class EditTests
                    Dim f As frmMain = Ui.StartMain()
                    f.txtMain.Text = "{" & vbLf & "    "
                    f.txtMain.Select(6, 0)
-                   f.cenToDoComment.PerformClick()
+                   f.conToDoComment.PerformClick()
                    With My.Forms.frmToDoComment
                        .txtAuthor.Text = "Anna"
                        .comPriority.SelectedIndex = 2
