@@ -9,11 +9,6 @@ Partial Public Class frmMain
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    ''' <summary>
-    ''' Every field declared WithEvents can be the target of Handles clauses in this partial class.
-    ''' Assigning a new control to one of these fields moves those handlers to the new object.
-    ''' Renaming a field breaks every Handles clause that names it.
-    ''' </summary>
     Friend WithEvents staMain As System.Windows.Forms.StatusStrip
     Friend WithEvents menMain As System.Windows.Forms.MenuStrip
     Friend WithEvents tooMain As System.Windows.Forms.ToolStrip
@@ -67,10 +62,6 @@ Partial Public Class frmMain
     Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents cmdFetchDSDT_Web As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents cmdNew As System.Windows.Forms.ToolStripMenuItem
-    ''' <summary>
-    ''' This is the Windows Forms timer, so Tick runs on the UI thread. Its handler may touch
-    ''' controls directly but blocks the form while it runs.
-    ''' </summary>
     Friend WithEvents timToolCheck As System.Windows.Forms.Timer
     Friend WithEvents cmdExtras As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents cmdNextScope As System.Windows.Forms.ToolStripMenuItem
@@ -92,11 +83,6 @@ Partial Public Class frmMain
     Friend WithEvents cmdSendBugMessage As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents cmdLicenseTemplates As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents cmdEditLicenseTemplates As System.Windows.Forms.ToolStripMenuItem
-    ''' <summary>
-    ''' The Global prefix makes the lookup start at the root namespace. This class sits inside its
-    ''' own EldeVio namespace block, so an unqualified EldeVio here could bind to a nested
-    ''' namespace instead. Keep the prefix on these typed data set and adapter references.
-    ''' </summary>
     Friend WithEvents TemplatesDataSet As Global.EldeVio.TemplatesDataSet
     ''' <summary>
     ''' Both binding sources and both table adapters work against the one TemplatesDataSet instance.
@@ -120,10 +106,6 @@ Partial Public Class frmMain
     Friend WithEvents colIcon As System.Windows.Forms.ColumnHeader
     Friend WithEvents colDescription As System.Windows.Forms.ColumnHeader
     Friend WithEvents lstWarnings As System.Windows.Forms.ListView
-    ''' <summary>
-    ''' Declaration order here has no effect on where a column, button or menu entry appears. That
-    ''' order comes from the order in which items are added to their collections.
-    ''' </summary>
     Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
@@ -154,20 +136,8 @@ Partial Public Class frmMain
     Friend WithEvents cmdCommandBrowser As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator40 As System.Windows.Forms.ToolStripSeparator
 
-    ''' <summary>
-    ''' Declared without bounds, this array is Nothing until it is ReDim'd or assigned. Until then,
-    ''' For Each over it and UBound on it both throw.
-    ''' </summary>
     Public KeyWordlist() As CONST_Keywords
-    ''' <summary>
-    ''' This is also Nothing until assigned, so treat it like strKeywordlist before calling instance
-    ''' members on it. These fields are Public on a Public class, so any caller can overwrite them
-    ''' without the form being told.
-    ''' </summary>
     Public strCurrentPath As String
-    ''' <summary>
-    ''' This is Nothing until a value is stored.
-    ''' </summary>
     Public strDosCommand As String
 
 End Class
